@@ -1,0 +1,334 @@
+''' <summary>
+''' Editor for one CMonster held in Monster. The left panel previews saved monsters by race, and the
+''' right tabs edit and save the current one under
+''' Projects\&lt;ProjectName&gt;\Monsters\&lt;race&gt;.
+''' </summary>
+Public Class frmMonsterEditor
+    Public Monster As New CMonster
+
+    Private Sub frmMonsterEditor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        ' Created up front so the race scan below always has a folder to search, even in a new
+        ' project.
+        If Not IO.Directory.Exists(InstallDirectory & "Projects\" & ProjectName & "\Monsters") Then
+            IO.Directory.CreateDirectory(InstallDirectory & "Projects\" & ProjectName & "\Monsters")
+        End If
+
+        Dim filemanager As New TBG.Utility.CFileManager
+
+        filemanager.FindFolders("Projects\" & ProjectName & "\Monsters")
+
+        Dim raceNames As String
+        For Each raceNames In filemanager.FoundFolders
+            comRaces.Items.Add(raceNames)
+            comExistingRaces.Items.Add(raceNames)
+        Next
+
+        If comRaces.Items.Count >= 1 Then
+            comRaces.SelectedIndex = 0
+        End If
+
+        If comExistingRaces.Items.Count >= 1 Then
+            ' Setting the index raises SelectedIndexChanged, which fills lstMonsters for the first
+            ' race.
+            comExistingRaces.SelectedIndex = 0
+        End If
+
+        ' Index 2 is "Animal", matching the default gender given to the new monster below.
+        comGenders.SelectedIndex = 2
+
+        Monster = New CMonster()
+
+        ' These defaults mirror the initial texts of the stat links, the message boxes and the
+        ' checkbox in the designer. Change both places together.
+        Monster.Information.Attack_Message = " attacks you!"
+        Monster.Information.Death_Message = " dies."
+        Monster.Information.Gender = CMonster.e_Gender.Animal
+        If comRaces.Items.Count >= 1 Then
+            Monster.Information.Race = CStr(comRaces.SelectedIndex = 0)
+        End If
+        Monster.Stats.HPMAX = 8
+        Monster.Stats.HP = 8
+        Monster.Stats.MP = 6
+        Monster.Stats.MPMAX = 6
+        Monster.Stats.Agility = 3
+        Monster.Stats.Power = 3
+        Monster.Stats.Strength = 2
+        Monster.Stats.Defense = 2
+        Monster.Fleeable = True
+
+
+        filemanager = New TBG.Utility.CFileManager
+
+        filemanager.FindFolders("Projects\" & ProjectName & "\Skills\")
+
+        Dim cats As String
+        For Each cats In filemanager.FoundFolders
+            comCategories.Items.Add(cats)
+        Next
+    End Sub
+
+    Private Sub lnkHP_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkHP.LinkClicked
+
+        Dim hp As Integer
+        Dim entered As String = InputBox("Enter the amount the Monster will have.", "Monster Stats Adjust", Monster.Stats.HPMAX)
+        ' Cancel returns an empty string, which fails IsNumeric, so the stat stays unchanged.
+        If Not IsNumeric(entered) Then Exit Sub
+        ' The implicit conversion rounds a decimal entry to an Integer, for example 2.5 becomes 2.
+        hp = entered
+        ' Zero is rejected and leaves the stat as it was. Negative values are accepted.
+        If CDbl(hp.ToString()) = 0 Or hp.ToString() = "" Then Exit Sub
+
+        Monster.Stats.HPMAX = hp
+        ' HP is set equal to its maximum, so the monster starts at full health.
+        Monster.Stats.HP = hp
+        lnkHP.Text = hp
+    End Sub
+
+    Private Sub lnkMP_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkMP.LinkClicked
+        Dim mp As Integer
+        Dim entered As String = InputBox("Enter the amount the Monster will have.", "Monster Stats Adjust", Monster.Stats.MPMAX)
+        If Not IsNumeric(entered) Then Exit Sub
+        mp = entered
+        If CDbl(mp.ToString()) = 0 Or mp.ToString() = "" Then Exit Sub
+
+        ' MP is set equal to its maximum, so the monster starts at full mana.
+        Monster.Stats.MPMAX = mp
+        Monster.Stats.MP = mp
+        lnkMP.Text = mp
+    End Sub
+
+    Private Sub lnkAgility_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkAgility.LinkClicked
+        Dim ag As Integer
+        Dim entered As String = InputBox("Enter the amount the Monster will have.", "Monster Stats Adjust", Monster.Stats.Agility)
+        If Not IsNumeric(entered) Then Exit Sub
+        ag = entered
+        If CDbl(ag.ToString()) = 0 Or ag.ToString() = "" Then Exit Sub
+
+        Monster.Stats.Agility = ag
+        lnkAgility.Text = ag
+    End Sub
+
+    Private Sub lnkPower_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkPower.LinkClicked
+        Dim pw As Integer
+        Dim entered As String = InputBox("Enter the amount the Monster will have.", "Monster Stats Adjust", Monster.Stats.Power)
+        If Not IsNumeric(entered) Then Exit Sub
+        pw = entered
+        If CDbl(pw.ToString()) = 0 Or pw.ToString() = "" Then Exit Sub
+
+        Monster.Stats.Power = pw
+        lnkPower.Text = pw
+    End Sub
+
+    Private Sub lnkStrength_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkStrength.LinkClicked
+        Dim st As Integer
+        Dim entered As String = InputBox("Enter the amount the Monster will have.", "Monster Stats Adjust", Monster.Stats.Strength)
+        If Not IsNumeric(entered) Then Exit Sub
+        st = entered
+        If CDbl(st.ToString()) = 0 Or st.ToString() = "" Then Exit Sub
+
+        Monster.Stats.Strength = st
+        lnkStrength.Text = st
+    End Sub
+
+    Private Sub lnkDefense_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkDefense.LinkClicked
+        Dim df As Integer
+        Dim entered As String = InputBox("Enter the amount the Monster will have.", "Monster Stats Adjust", Monster.Stats.Defense)
+        If Not IsNumeric(entered) Then Exit Sub
+        df = entered
+        If CDbl(df.ToString()) = 0 Or df.ToString() = "" Then Exit Sub
+
+        Monster.Stats.Defense = df
+        lnkDefense.Text = df
+    End Sub
+
+    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFleeable.CheckedChanged
+
+        Monster.Fleeable = chkFleeable.Checked
+    End Sub
+
+    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+        ' The designer's placeholder text counts as no name.
+        If txtName.Text = "MonsterName" Then
+            MessageBox.Show("Please enter a valid Monster Name", "Invalid Monster Name", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+
+        If comRaces.Items.Count = 0 Or comRaces.Text = "" Then
+            MessageBox.Show("You need to select a race for this monster. Either create a race or select an existing race before saving.", "Failed to save", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+
+        Monster.Information.Description = txtDescription.Text
+        Monster.Information.Gender = comGenders.SelectedIndex
+        Monster.Information.Race = comRaces.Text
+        Monster.Information.Name = txtName.Text
+        ' CLng needs numeric text in txtExp.
+        Monster.Stats.Experiance = CLng(txtExp.Text)
+
+
+        Monster.Save()
+
+    End Sub
+
+    Private Sub btnSaveMessages_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveMessages.Click
+        ' The attack and death messages reach Monster only through this button. Saving does not
+        ' read these boxes.
+        Monster.Information.Attack_Message = txtAttackMessage.Text
+        Monster.Information.Death_Message = txtDeathMessage.Text
+    End Sub
+
+    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
+
+        ' When nothing is selected, SelectedItem is Nothing, and VB compares Nothing equal to "",
+        ' so this also covers no selection.
+        If lstMonsters.SelectedItem = "" Then
+            MessageBox.Show("Select an existing monster to load first!", "Load Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+
+        Monster.Load(CStr(lstMonsters.SelectedItem), comExistingRaces.Text, True)
+
+        txtName.Text = Monster.Information.Name
+        txtDeathMessage.Text = Monster.Information.Death_Message
+        txtAttackMessage.Text = Monster.Information.Attack_Message
+        txtDescription.Text = Monster.Information.Description
+        comRaces.SelectedItem = Monster.Information.Race
+        comGenders.SelectedIndex = Monster.Information.Gender
+        lnkHP.Text = Monster.Stats.HPMAX
+        lnkMP.Text = Monster.Stats.MPMAX
+        lnkAgility.Text = Monster.Stats.Agility
+        txtExp.Text = Monster.Stats.Experiance
+        lnkDefense.Text = Monster.Stats.Defense
+        lnkPower.Text = Monster.Stats.Power
+        lnkStrength.Text = Monster.Stats.Strength
+        chkFleeable.Checked = Monster.Fleeable
+        Dim skillName As String
+        For Each skillName In Monster.Skills.Skill
+            lstMonsterSkills.Items.Add(skillName)
+        Next
+    End Sub
+
+    Private Sub comExistingRaces_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comExistingRaces.SelectedIndexChanged
+        lstMonsters.Items.Clear()
+        Dim raceGet As New TBG.Utility.CFileManager()
+        Dim imageNames As String
+
+        ' A race with no folder leaves the list empty, because it was already cleared.
+        If Not IO.Directory.Exists(InstallDirectory & "Projects\" & ProjectName & "\Monsters\" & comExistingRaces.Text) Then Exit Sub
+        raceGet.FindFiles("Projects\" & ProjectName & "\Monsters\" & comExistingRaces.Text, "*.*")
+
+        For Each imageNames In raceGet.FoundFiles
+            ' Files ending in "_Description" are skipped, so only the monster entries themselves
+            ' are listed.
+            If Not imageNames.EndsWith("_Description") Then lstMonsters.Items.Add(imageNames)
+        Next
+    End Sub
+
+    Private Sub btnRacesNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRacesNew.Click
+        ' Passing -1 for both positions keeps InputBox at its default placement.
+        Dim NewRace As String = InputBox("Enter the name for the new Race", "Create Race", "", -1, -1)
+        ' Cancel and an empty entry both return "".
+        If NewRace = "" Or NewRace = Nothing Then Exit Sub
+        ' An existing race is ignored, so no duplicate entry reaches either combo.
+        If IO.Directory.Exists(InstallDirectory & "Projects\" & ProjectName & "\Monsters\" & NewRace) = True Then Exit Sub
+
+        IO.Directory.CreateDirectory(InstallDirectory & "Projects\" & ProjectName & "\Monsters\" & NewRace)
+        comRaces.Items.Add(NewRace)
+
+        comRaces.Refresh()
+        comExistingRaces.Items.Add(NewRace)
+
+    End Sub
+
+    Private Sub lstMonsters_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstMonsters.SelectedIndexChanged
+
+        ' A separate instance is used for the preview, so browsing never changes the monster being
+        ' edited.
+        Dim NewMonster As New CMonster
+
+        NewMonster.Load(CStr(lstMonsters.SelectedItem), comExistingRaces.Text, True)
+        lblName.Text = "Name: " & NewMonster.Information.Name
+        lblGender.Text = "Gender: " & NewMonster.Information.Gender
+        lblpHP.Text = "HP: " & NewMonster.Stats.HPMAX
+        lblpMP.Text = "MP: " & NewMonster.Stats.MPMAX
+        lblpAgility.Text = "Agility: " & NewMonster.Stats.Agility
+        lblpDefense.Text = "Defense: " & NewMonster.Stats.Defense
+        lblpStrength.Text = "Strength: " & NewMonster.Stats.Strength
+        lblpPower.Text = "Power: " & NewMonster.Stats.Power
+        txtpAttackMEssage.Text = NewMonster.Information.Attack_Message
+        txtpDeathMessage.Text = NewMonster.Information.Death_Message
+        txtpDescription.Text = NewMonster.Information.Description
+        lblExp.Text = "Experiance: " & NewMonster.Stats.Experiance
+        NewMonster = Nothing
+
+
+    End Sub
+
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSkillEditor.Click
+        Dim NewSkill As New frmSkills
+
+        NewSkill.Show()
+        Me.Hide()
+        ' Pumping messages here keeps this handler from returning until the skill designer is
+        ' closed or hidden, while the hidden editor stays responsive; it is shown again
+        ' afterwards.
+        While NewSkill.Visible
+            Application.DoEvents()
+        End While
+        Me.Show()
+    End Sub
+
+    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+        Monster = New CMonster
+    End Sub
+
+    Private Sub comCategories_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comCategories.SelectedIndexChanged
+        Dim raceGet As New TBG.Utility.CFileManager()
+        lstSkills.Items.Clear()
+        Dim imageNames As String
+        raceGet.FindFiles("Projects\" & ProjectName & "\Skills\" & comCategories.Text, "*.*")
+
+        For Each imageNames In raceGet.FoundFiles
+            ' Files ending in "_Description" are skipped, so only skill entries are listed.
+            If Not imageNames.EndsWith("_Description") Then lstSkills.Items.Add(imageNames)
+        Next
+
+    End Sub
+
+    Private Sub btnAddSkill_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddSkill.Click
+        If lstSkills.Items.Count = 0 Then
+            MessageBox.Show("You need to use the skill designer to create a skill before you can add a skill to the monster.", "No Skills created", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        ElseIf lstSkills.SelectedItem = "" Then
+            MessageBox.Show("Please select a skill from the list above first.", "No Skills Selected", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+
+        lstMonsterSkills.Items.Add(lstSkills.SelectedItem)
+        ' Skill and Category are parallel lists, so entry i of Category is the folder that skill i
+        ' came from. Every add or remove must touch both.
+        Monster.Skills.Skill.Add(lstSkills.SelectedItem)
+        Monster.Skills.Category.Add(comCategories.Text)
+    End Sub
+
+    Private Sub btnRemoveSkill_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemoveSkill.Click
+        If lstMonsterSkills.SelectedItem = "" Then
+            MessageBox.Show("Select a skill to remove first.", "Remove Skill", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+
+        ' The index has to be read before the skill is removed, because IndexOf no longer finds it
+        ' afterwards.
+        Monster.Skills.Category.Remove(Monster.Skills.Skill.IndexOf(lstMonsterSkills.SelectedItem))
+        Monster.Skills.Skill.Remove(lstMonsterSkills.SelectedItem)
+        lstMonsterSkills.Items.Remove(lstMonsterSkills.SelectedItem)
+    End Sub
+
+    Private Sub lstSkills_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstSkills.SelectedIndexChanged
+
+        Skill.Load(CStr(lstSkills.SelectedItem), comCategories.Text, True)
+        txtSkillDescription.Text = Skill.Information.Description
+    End Sub
+End Class

@@ -1,0 +1,274 @@
+Imports TBGEngine.TBG
+Imports TBGEngine.TBG.Utility
+
+
+Public Class frmSkills
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Ensures the project's Skills folder exists before listing categories, so a new project opens
+    ''' with an empty category list.
+    ''' </summary>
+    Private Sub frmSkills_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Check for Skill directory
+        If System.IO.Directory.Exists(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Skills\") = False Then
+            ' CreateDirectory also creates any missing parent folders in the path.
+            System.IO.Directory.CreateDirectory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Skills")
+        End If
+
+        ' Fill the skill directory with all the skill categories
+        Dim Directories As String
+        Dim fManager As New Utility.CFileManager
+        fManager.FindFolders("Projects\" & Startup.ProjectName & "\Skills\")
+        For Each Directories In fManager.FoundFolders
+            Me.comCategories.Items.Add(Directories)
+        Next
+        ' Select the first category if any, then create a new skill object
+        If Me.comCategories.Items.Count >= 1 Then
+            ' This fires comCategories_SelectedIndexChanged, which fills lstSkills for the first
+            ' category.
+            Me.comCategories.SelectedIndex = 0
+        End If
+
+        ' Must come before the next line, whose change event writes into Startup.Skill.
+        Startup.Skill = New CSkills
+        ' The DropDownList starts with no selection; setting index 0 makes "Missed." the default
+        ' stored evade message.
+        Me.comEvadeMessage.SelectedIndex = 0
+    End Sub
+
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        Dim OpenDirectory As String
+        OpenDirectory = InputBox("Enter the name of the category you want to create.", "Create a Category")
+        ' InputBox returns "" on Cancel, so cancelling creates nothing.
+        If OpenDirectory = "" Or OpenDirectory = Nothing Then Exit Sub
+        ' Only the list is checked for duplicates; CreateDirectory on an existing folder leaves it
+        ' unchanged.
+        If Me.comCategories.Items.Contains(OpenDirectory) Then Exit Sub
+        System.IO.Directory.CreateDirectory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Skills\" & OpenDirectory)
+        Me.comCategories.Items.Add(OpenDirectory)
+        ' Selecting the new category fires comCategories_SelectedIndexChanged, which clears
+        ' lstSkills for the empty folder.
+        Me.comCategories.SelectedItem = OpenDirectory
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+
+    End Sub
+
+    Private Sub comCategories_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comCategories.SelectedIndexChanged
+        Dim Files As String
+        Dim fManager As New Utility.CFileManager
+        ' Text is "" when nothing is selected.
+        If Me.comCategories.Text <> "" Then
+            ' Load files into list if the file doesnt end with _Description
+            fManager.FindFiles("Projects\" & Startup.ProjectName & "\Skills\" & Me.comCategories.Text, "*.*")
+            Me.lstSkills.Items.Clear()
+            For Each Files In fManager.FoundFiles
+                ' Files whose names end in "_Description" stay out of the skill list.
+                If Files.EndsWith("_Description") = False Then
+                    Me.lstSkills.Items.Add(Files)
+                End If
+            Next
+            Startup.Skill.Information.Category = Me.comCategories.Text
+        End If
+    End Sub
+
+
+#Region " Options "
+#Region " File "
+    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+        ' The new object must exist before the boxes below are reset, because their CheckedChanged
+        ' handlers write into Startup.Skill.
+        Startup.Skill = New CSkills
+        Me.txtSkillName.Text = Nothing
+        Me.txtMPCost.Text = 0
+        Me.txtExplanation.Text = " uses this skill!"
+        Dim StartLoop As Integer = 0, FinishLoop As Integer, Counter As Integer
+        ' SetItemChecked does not raise SelectedIndexChanged, so the new skill's Conditions and
+        ' Attributes are not rebuilt here.
+        For FinishLoop = StartLoop To Me.lstConditions.Items.Count - 1
+            Me.lstConditions.SetItemChecked(FinishLoop, False)
+        Next
+        StartLoop = 0
+        For FinishLoop = StartLoop To Me.lstAttributes.Items.Count - 1
+            Me.lstAttributes.SetItemChecked(FinishLoop, False)
+        Next
+        Me.chkHP.Checked = False
+        Me.chkMP.Checked = False
+        Me.chkAgility.Checked = False
+        Me.chkDefense.Checked = False
+        Me.chkStrength.Checked = False
+        Me.chkPower.Checked = False
+        Me.txtSuccess.Text = 0
+        Me.txtDamage.Text = 0
+        Me.txtDescription.Text = Nothing
+    End Sub
+
+#End Region
+#Region " General "
+    Private Sub comEvadeMessage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comEvadeMessage.SelectedIndexChanged
+        ' The stored value is the item's position (0 Missed, 1 Dodged, 2 Failed), so reordering
+        ' the items changes what saved skills mean.
+        Startup.Skill.EvadeMessage = Me.comEvadeMessage.SelectedIndex
+    End Sub
+
+    Private Sub chkHP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHP.CheckedChanged
+        Startup.Skill.Status_Down.HP = Me.chkHP.Checked
+    End Sub
+
+    Private Sub chkMP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMP.CheckedChanged
+        Startup.Skill.Status_Down.MP = Me.chkMP.Checked
+    End Sub
+
+    Private Sub chkAgility_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAgility.CheckedChanged
+        Startup.Skill.Status_Down.Agility = Me.chkAgility.Checked
+    End Sub
+
+    Private Sub chkDefense_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDefense.CheckedChanged
+        Startup.Skill.Status_Down.Defense = Me.chkDefense.Checked
+
+    End Sub
+
+    Private Sub chkStrength_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkStrength.CheckedChanged
+        Startup.Skill.Status_Down.Strength = Me.chkStrength.Checked
+    End Sub
+
+    Private Sub chkPower_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPower.CheckedChanged
+        Startup.Skill.Status_Down.Power = Me.chkPower.Checked
+    End Sub
+
+    Private Sub lstConditions_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConditions.SelectedIndexChanged
+        ' The list is rebuilt from scratch in list order, so it never holds duplicates.
+        Startup.Skill.Conditions.Clear()
+        Dim StartLoop As Integer = 0, FinishLoop As Integer
+        For FinishLoop = StartLoop To Me.lstConditions.CheckedItems.Count - 1
+            Startup.Skill.Conditions.Add(Me.lstConditions.CheckedItems(FinishLoop))
+        Next
+    End Sub
+    Private Sub CheckedListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstAttributes.SelectedIndexChanged
+        Startup.Skill.Attributes.Clear()
+        Dim StartLoop As Integer = 0, FinishLoop As Integer
+        For FinishLoop = StartLoop To Me.lstAttributes.CheckedItems.Count - 1
+            Startup.Skill.Attributes.Add(Me.lstAttributes.CheckedItems(FinishLoop))
+        Next
+    End Sub
+#End Region
+
+#Region " File "
+    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+        ' In VB, Nothing compares equal to "", so both tests match the same empty name.
+        If Me.txtSkillName.Text = "" Or Me.txtSkillName.Text = Nothing Then
+            MessageBox.Show("Please enter a skill name!", "Save Failed", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
+
+        ' Only text fields are copied here; check boxes, lists and the evade message are pushed
+        ' into the skill by their own handlers.
+        Startup.Skill.Information.Description = Me.txtDescription.Text
+        Startup.Skill.Information.Explanation = Me.txtExplanation.Text
+        Startup.Skill.Information.Name = Me.txtSkillName.Text
+        Startup.Skill.Information.MPCost = Me.txtMPCost.Text
+
+        Startup.Skill.Rates.Damage = Me.txtDamage.Text
+        Startup.Skill.Rates.Success = Me.txtSuccess.Text
+
+        Startup.Skill.Save()
+    End Sub
+
+    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+        ' With no selection, SelectedItem is Nothing, which equals "" in VB, so this also stops
+        ' here.
+        If Me.lstSkills.SelectedItem = "" Then
+            MessageBox.Show("Select a skill to load first.", "Load failed", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+
+        Startup.Skill.Load(Me.lstSkills.SelectedItem, Me.comCategories.Text, True)
+        Me.txtSkillName.Text = Startup.Skill.Information.Name
+        Me.txtMPCost.Text = Startup.Skill.Information.MPCost
+        Me.txtExplanation.Text = Startup.Skill.Information.Explanation
+
+        ' This and the check-box assignments below fire their change handlers, which write the
+        ' same loaded values back into the skill.
+        Me.comEvadeMessage.SelectedIndex = Startup.Skill.EvadeMessage
+
+        Me.chkHP.Checked = Startup.Skill.Status_Down.HP
+        Me.chkMP.Checked = Startup.Skill.Status_Down.MP
+        Me.chkAgility.Checked = Startup.Skill.Status_Down.Agility
+        Me.chkDefense.Checked = Startup.Skill.Status_Down.Defense
+        Me.chkStrength.Checked = Startup.Skill.Status_Down.Strength
+        Me.chkPower.Checked = Startup.Skill.Status_Down.Power
+
+        Dim StartLoot As Integer = 0, FinishLoot As Integer, FinishLoot2 As Integer, StartLoot2 As Integer
+        Dim Exists As Boolean
+
+        ' Boxes are only ever checked here; conditions that match no list item are skipped.
+        For FinishLoot = StartLoot To Startup.Skill.Conditions.Count - 1
+            Exists = False
+            For StartLoot2 = 0 To Me.lstConditions.Items.Count - 1
+                If Me.lstConditions.Items(StartLoot2) = Startup.Skill.Conditions.Item(FinishLoot) Then
+                    Me.lstConditions.SetItemChecked(StartLoot2, True)
+                    Exists = True
+                End If
+            Next
+        Next
+
+        Dim StartLoot3 As Integer = 0, FinishLoot3 As Integer, FinishLoot4 As Integer, StartLoot4 As Integer
+        Dim Exists2 As Boolean
+
+        For FinishLoot3 = StartLoot3 To Startup.Skill.Attributes.Count - 1
+            Exists2 = False
+            For StartLoot4 = 0 To Me.lstAttributes.Items.Count - 1
+                If Me.lstAttributes.Items(StartLoot4) = Startup.Skill.Attributes.Item(FinishLoot3) Then
+                    Me.lstAttributes.SetItemChecked(StartLoot4, True)
+                    Exists2 = True
+                End If
+            Next
+        Next
+
+        Me.txtDescription.Text = Startup.Skill.Information.Description
+    End Sub
+
+    Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
+        If Me.lstSkills.SelectedItem = Nothing Then
+            MessageBox.Show("Select a skill to delete first!", "Failed to delete", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+
+        Dim Answer As MsgBoxResult
+        Answer = MessageBox.Show("You are about to delete an existing skill. Is this okay?", "Delete Skill", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+
+        ' MessageBox returns a DialogResult; its No has the same value as MsgBoxResult.No.
+        If Answer = MsgBoxResult.No Then Exit Sub
+
+        ' File.Delete does nothing when the file is already gone.
+        System.IO.File.Delete(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Skills\" & Me.comCategories.Text & "\" & Me.lstSkills.SelectedItem)
+        ' Removed after the delete, because the path above reads the selected item.
+        Me.lstSkills.Items.Remove(Me.lstSkills.SelectedItem)
+
+    End Sub
+
+#End Region
+
+#End Region
+
+
+    Private Sub txtExplanation_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtExplanation.TextChanged
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+    End Sub
+End Class

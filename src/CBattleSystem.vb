@@ -65,18 +65,16 @@ Public Class CBattleSystem
         'if (monster is number 1, fill monster1 info [and so on])
         If Startup.Room.Information.Monsters.MonsterName.Count = 1 Then
             Monster1 = New CMonster
-            ' Experiance is never reset here, so repeated calls keep adding to it.
-            Experiance = Experiance + Monster1.Stats.Experiance
             monst1 = True
             bMonst1Dead = False
 
             Monster1.Load(Startup.Room.Information.Monsters.MonsterName(0), Startup.Room.Information.Monsters.MonsterCategory(0), False)
+            ' Experiance is never reset here, so repeated calls keep adding to it.
+            Experiance = Experiance + Monster1.Stats.Experiance
             sendMessage("A " & Monster1.Information.Name & " attacks!", False)
         ElseIf Startup.Room.Information.Monsters.MonsterName.Count = 2 Then
             Monster1 = New CMonster
             Monster2 = New CMonster
-            Experiance = Experiance + Monster1.Stats.Experiance
-            Experiance = Experiance + Monster2.Stats.Experiance
             monst1 = True
             monst2 = True
             bMonst1Dead = False
@@ -84,6 +82,8 @@ Public Class CBattleSystem
 
             Monster1.Load(Startup.Room.Information.Monsters.MonsterName(0), Startup.Room.Information.Monsters.MonsterCategory(0), False)
             Monster2.Load(Startup.Room.Information.Monsters.MonsterName(1), Startup.Room.Information.Monsters.MonsterCategory(1), False)
+            Experiance = Experiance + Monster1.Stats.Experiance
+            Experiance = Experiance + Monster2.Stats.Experiance
             sendMessage("A " & Monster1.Information.Name & " attacks!", False)
             sendMessage("A " & Monster2.Information.Name & " attacks!", False)
 
@@ -91,9 +91,6 @@ Public Class CBattleSystem
             Monster1 = New CMonster
             Monster2 = New CMonster
             Monster3 = New CMonster
-            Experiance = Experiance + Monster1.Stats.Experiance
-            Experiance = Experiance + Monster2.Stats.Experiance
-            Experiance = Experiance + Monster3.Stats.Experiance
             monst1 = True
             monst2 = True
             monst3 = True
@@ -104,6 +101,9 @@ Public Class CBattleSystem
             Monster1.Load(Startup.Room.Information.Monsters.MonsterName(0), Startup.Room.Information.Monsters.MonsterCategory(0), False)
             Monster2.Load(Startup.Room.Information.Monsters.MonsterName(1), Startup.Room.Information.Monsters.MonsterCategory(1), False)
             Monster3.Load(Startup.Room.Information.Monsters.MonsterName(2), Startup.Room.Information.Monsters.MonsterCategory(2), False)
+            Experiance = Experiance + Monster1.Stats.Experiance
+            Experiance = Experiance + Monster2.Stats.Experiance
+            Experiance = Experiance + Monster3.Stats.Experiance
             sendMessage("A " & Monster1.Information.Name & " attacks!", False)
             sendMessage("A " & Monster2.Information.Name & " attacks!", False)
             sendMessage("A " & Monster3.Information.Name & " attacks!", False)
@@ -119,12 +119,12 @@ Public Class CBattleSystem
             AttackOrder.Add("player")
             AttackOrder.Add("monst1")
             If monst2 = True Then AttackOrder.Add("monst2")
-            If monst3 = True Then AttackOrder.Add("Monst3")
+            If monst3 = True Then AttackOrder.Add("monst3")
             'player, monster1, monster2, monster3
         ElseIf AttkOrder < 70 Then
             AttackOrder.Add("monst1")
             If monst2 = True Then AttackOrder.Add("monst2")
-            If monst3 = True Then AttackOrder.Add("Monst3")
+            If monst3 = True Then AttackOrder.Add("monst3")
             AttackOrder.Add("player")
 
             'monster1, monster2, monster3, player
@@ -160,6 +160,77 @@ Public Class CBattleSystem
 
         FormAccess.timerBattle.Start()
     End Function
+
+    ''' <summary>
+    ''' Runs on each tick of FormAccess.timerBattle: the next entry of AttackOrder takes its turn. A
+    ''' living monster attacks; at the player's entry the battle waits until the player attacks.
+    ''' </summary>
+    Public Sub NextTurn()
+        If bBattleFinished = True Or bWaiting = True Then Exit Sub
+        Dim Turn As String = AttackOrder(attackNum)
+        attackNum = (attackNum + 1) Mod AttackOrder.Count
+        If Turn = "player" Then
+            bWaiting = True
+            sendMessage("Your turn! Type attack, then the name of the monster to attack.", False)
+        ElseIf Turn = "monst1" And bMonst1Dead = False Then
+            MonsterTurn(Monster1)
+        ElseIf Turn = "monst2" And bMonst2Dead = False Then
+            MonsterTurn(Monster2)
+        ElseIf Turn = "monst3" And bMonst3Dead = False Then
+            MonsterTurn(Monster3)
+        End If
+    End Sub
+
+    Private Sub MonsterTurn(ByVal Attacker As CMonster)
+        sendMessage(Attacker.Information.Name & Attacker.Information.Attack_Message, False)
+        Attacker.Attack()
+        If Player.PlayerInformation.Stats.Health <= 0 Then
+            Player.bDead = True
+            FinishBattle()
+            sendMessage("You have been killed by the " & Attacker.Information.Name & "!", True)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The player's turn: the first living monster of that name, in any letter case, is attacked.
+    ''' One whose HP falls to 0 or below dies, and the last death ends the battle and awards its
+    ''' experience.
+    ''' </summary>
+    Public Sub PlayerAttack(ByVal MonsterName As String)
+        If bWaiting = False Then
+            sendMessage("It is not your turn yet!", False)
+            Exit Sub
+        End If
+        Dim Target As CMonster
+        If bMonst1Dead = False AndAlso Monster1.Information.Name.ToLower = MonsterName.ToLower Then
+            Target = Monster1
+        ElseIf bMonst2Dead = False AndAlso Monster2.Information.Name.ToLower = MonsterName.ToLower Then
+            Target = Monster2
+        ElseIf bMonst3Dead = False AndAlso Monster3.Information.Name.ToLower = MonsterName.ToLower Then
+            Target = Monster3
+        Else
+            sendMessage("There is no " & MonsterName & " to attack!", False)
+            Exit Sub
+        End If
+        bWaiting = False
+        Player.AttackedObject = Target.Information.Name
+        Player.Attack(Target)
+        If Target.Stats.HP > 0 Then Exit Sub
+        sendMessage(Target.Information.Name & Target.Information.Death_Message, False)
+        If Target Is Monster1 Then bMonst1Dead = True
+        If Target Is Monster2 Then bMonst2Dead = True
+        If Target Is Monster3 Then bMonst3Dead = True
+        If bMonst1Dead And bMonst2Dead And bMonst3Dead Then
+            FinishBattle()
+            Player.UpdateExperiance(Experiance)
+        End If
+    End Sub
+
+    Private Sub FinishBattle()
+        FormAccess.timerBattle.Stop()
+        bBattleFinished = True
+        bAttacking = False
+    End Sub
 
     ''' <summary>
     ''' Only "attack" is recognised, in any letter case. Every other command returns Nothing.

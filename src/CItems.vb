@@ -1,4 +1,5 @@
 Imports TBGEngine.TBG.Runtimes
+Namespace TBG.Runtimes
 ''' <summary>
 ''' Holds one item's data. Save writes it out as key=value lines, one line per field.
 ''' </summary>
@@ -107,3 +108,4 @@ Public Class CItems
         m_FileManager.SaveFile(ItemData.ItemInformation.Name, Category)
     End Sub
 End Class
+End Namespace

@@ -94,11 +94,12 @@ Public Class CMonster
         Dim data As String
         Dim Folder As String = Race
         ' In testing, or when the caller asks, the file is read from the Projects folder.
-        ' Otherwise it is read from <ProjectName>\Monsters directly under InstallDirectory.
+        ' Otherwise it is read from the published game's Monsters folder.
         If Project.bTesting Or bNeedsProjectsFolder = True Then
             m_FileManager.LoadFile(Monster, InstallDirectory & "Projects\" & ProjectName & "\Monsters\" & Race & "\")
         Else
-            m_FileManager.LoadFile(Monster, InstallDirectory & ProjectName & "\Monsters\" & Race & "\")
+            Folder = Runtime.ProjectDirectory & "Monsters\" & Race
+            m_FileManager.LoadFile(Monster, Folder & "\")
         End If
         ' These are separate If blocks, but no key is a prefix of another because each includes
         ' its "=", e.g. "HP=" never matches "HPMAX=". Numbers and Fleeable convert implicitly from
@@ -188,7 +189,7 @@ Public Class CMonster
         End If
         ' Next's upper bound is exclusive, so the first factor is -2 to 1 and the second is 0 to
         ' 3. Strength therefore shifts by -6 to +3.
-        Dim atk As Integer = (Monster.Stats.Strength) + (R.Next(-2, 2) * R.Next(0, 4))
+        Dim atk As Integer = (Stats.Strength) + (R.Next(-2, 2) * R.Next(0, 4))
         ' Agility counts once or twice.
         Dim def As Integer = (Player.PlayerInformation.Stats.Defense) + (Player.PlayerInformation.Stats.Agility * (R.Next(1, 3)))
         ' Noise is -5 to 4. Example: atk 12 against Defense 4 plus Agility 3 doubled, so def 10;
@@ -216,6 +217,11 @@ Public Class CMonster
         ' becomes 8, and 13 / 2 = 6.5 becomes 6.
         damage = damage / 2
         damage = damage + (Skill.Rates.Damage * "0.5")
+        BattleSystem.sendMessage(Information.Name & " uses " & Skill.Information.Name & " and damages you for " & damage & " hp!", False)
+        Player.PlayerInformation.Stats.Health -= damage
+        If Player.PlayerInformation.Stats.Health <= 0 Then
+            Player.PlayerInformation.Stats.Health = 0
+        End If
     End Sub
 
 End Class

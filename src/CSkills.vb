@@ -137,7 +137,7 @@ Public Class CSkills
         End If
     End Sub
     ''' <summary>
-    ''' With the default False the folder is resolved without the leading Projects\ segment.
+    ''' With the default False the folder is the published game's Skills folder.
     ''' </summary>
     Public Sub Load(ByVal Name As String, ByVal Category As String, Optional ByVal bNeedsProjectsFolder As Boolean = False)
         Dim Fileman As New TBG.Utility.CFileManager
@@ -146,7 +146,7 @@ Public Class CSkills
         If bNeedsProjectsFolder = True Then
             CustomFol = "Projects\" & Startup.ProjectName & "\Skills\" & Category & "\"
         Else
-            CustomFol = Startup.ProjectName & "\Skills\" & Category & "\"
+            CustomFol = Startup.Runtime.ProjectDirectory & "Skills\" & Category & "\"
         End If
         Fileman.LoadFile(Name, CustomFol)
         ' Each Substring offset equals the length of its key, '=' included. For example,

@@ -8,9 +8,9 @@ Module DosRuntime
         If Project.CheckTestingState = True Then Exit Sub
         Runtime.Print("Welcome to " & ProjectName & "!", False)
         Console.WriteLine(" " & vbCr & " " & vbCr)
-        ' A game only starts when the players folder exists; otherwise the folder is created and
+        ' A game only starts when the Players folder exists; otherwise the folder is created and
         ' this start ends.
-        If (Directory.Exists(Runtime.ProjectDirectory & "players")) Then
+        If (Directory.Exists(Runtime.ProjectDirectory & "Players")) Then
             Dim txtCommandLine As String
             Dim runtimeGame As New TBG.Utility.CFileSearcher("*.*")
             Dim bFileExists As Boolean = False
@@ -34,7 +34,9 @@ Module DosRuntime
                     Console.WriteLine("Name was not found! Do you want to create a new character? {y/n}")
                     ContinueString = Console.ReadLine()
                     If (ContinueString.ToLower = "y") Then
-
+                        Player = New TBG.Runtimes.CPlayer
+                        Player.Create(playername)
+                        bFileExists = True
                     End If
                 End If
             Loop
@@ -44,24 +46,9 @@ Module DosRuntime
             Log("Startup time: " & DateTime.Now)
             Log("Loading " & App & "...")
             bEngineRunning = True
-            Dim lineIn As String
-            Dim filecontent As String
-            ' The story is read line by line on file number 1 and joined with vbCr.
-            FileOpen(1, Runtime.ProjectDirectory & ProjectName & ".Story", OpenMode.Input, OpenAccess.Read)
-            Do Until EOF(1) = True
-                lineIn = LineInput(1)
-                filecontent &= lineIn & vbCr
-            Loop
-            FileClose(1)
-            ' The first room comes from the loaded player's saved world folder and room.
-            Room.Load(Runtime.ProjectDirectory & "Worlds\" & Player.PlayerInformation.World & "\", Player.PlayerInformation.Room)
-            Runtime.Print(vbCr, False)
-            Runtime.Print(filecontent, False)
-            Runtime.look()
-            Runtime.currentRoom = Room.Information.Name
-            Runtime.currentWorld = Room.Information.World
-            ' Commands are read until bEngineRunning turns False; End then stops the whole
-            ' process.
+            Runtime.StartGame()
+            ' Commands are read until bEngineRunning turns False, which Runtime.Quit does in a test
+            ' run; in a game, exit ends the process there.
             Do While (bEngineRunning = True)
                 Console.Write("Command: ")
                 txtCommandLine = Console.ReadLine
@@ -69,7 +56,6 @@ Module DosRuntime
                 ' DoEvents lets window events run between commands.
                 Application.DoEvents()
             Loop
-            End
         Else
             Directory.CreateDirectory(Runtime.ProjectDirectory & "Players")
         End If

@@ -18,7 +18,7 @@ Module Startup
     Public Runtime As New TBG.Runtimes.CRunTimes
     Public Player As New TBG.Runtimes.CPlayer
     Public Room As New CRoom
-    Public Item As New CItems
+    Public Item As New TBG.Runtimes.CItems
     Public NPC As New CNPC
     Public Monster As New CMonster
     Public Skill As New CSkills

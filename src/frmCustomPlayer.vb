@@ -19,12 +19,12 @@ Public Class frmCustomPlayer
         ' Selecting a world refills comRooms through comWorlds_SelectedIndexChanged, so the room
         ' can only be chosen after the world.
         comRooms.SelectedItem = Project.StartingRoom
-        If IO.File.Exists(InstallDirectory & "Projects\" & ProjectName & "\Custom.player") = True Then
+        If IO.File.Exists(InstallDirectory & "Projects\" & ProjectName & "\custom.player") = True Then
             Dim linee As String
 
             ' File number 1 is also used by btnLoad_Click, so it must be closed before that
-            ' handler runs. Windows file names ignore case, so this opens the file checked above.
-            FileOpen(1, InstallDirectory & "Projects\" & ProjectName & "\Custom.Player", OpenMode.Input, OpenAccess.Read)
+            ' handler runs.
+            FileOpen(1, InstallDirectory & "Projects\" & ProjectName & "\custom.player", OpenMode.Input, OpenAccess.Read)
 
             Do Until EOF(1)
                 linee = (LineInput(1))

@@ -113,7 +113,7 @@ Public Class frmEditor
         X.FoundFiles.Add("ProjectName=" & Startup.ProjectName)
         X.FoundFiles.Add("AuthorName=" & Startup.AuthorName)
         X.FoundFiles.Add("ProjectVersion=" & Startup.ProjectVersion)
-        X.FoundFiles.Add("invalidDirection=" & Startup.Project.Messages.InvalidDirection)
+        X.FoundFiles.Add("InvalidDirection=" & Startup.Project.Messages.InvalidDirection)
         X.SaveFile(Startup.ProjectName & ".information", "Projects\" & Startup.ProjectName)
 
         Me.txtAuthor.Text = Startup.AuthorName
@@ -232,9 +232,7 @@ Public Class frmEditor
         Dim myFileManager As New CFileManager
 
         Startup.Log("Loading project " & Me.lstProjects.SelectedItem, False)
-        ' Windows file names ignore case, so ".Information" finds the ".information" file written
-        ' when the project was created.
-        myFileManager.LoadFile(Me.lstProjects.SelectedItem & ".Information", "Projects\" & Me.lstProjects.SelectedItem)
+        myFileManager.LoadFile(Me.lstProjects.SelectedItem & ".information", "Projects\" & Me.lstProjects.SelectedItem)
 
         'Now load in our data. 
         For Each str In myFileManager.FoundFiles
@@ -319,9 +317,9 @@ Public Class frmEditor
         'CODE CHANGE: instead of rsdFile.credits it is now ProjectName.credits
         '**********************************************************
 
-        If System.IO.File.Exists(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\" & Startup.ProjectName & ".Credits") Then
+        If System.IO.File.Exists(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\" & Startup.ProjectName & ".credits") Then
             'Yes, Open up the credits file and load it in.
-            FileOpen(1, Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\" & Startup.ProjectName & ".Credits", OpenMode.Input, OpenAccess.Read)
+            FileOpen(1, Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\" & Startup.ProjectName & ".credits", OpenMode.Input, OpenAccess.Read)
             Do While EOF(1) = False
                 Me.txtAboutProject.Text += LineInput(1) & vbCr
             Loop
@@ -612,9 +610,7 @@ Public Class frmEditor
         If myFileManager.Matches.Count > 0 Then
             'Create the monster folder
             Startup.Log("Directory created: \Published\Monsters", False)
-            ' "\monsters" and "\Monsters\" name the same folder, since Windows file names ignore
-            ' case.
-            System.IO.Directory.CreateDirectory(strPublishPath & "\monsters")
+            System.IO.Directory.CreateDirectory(strPublishPath & "\Monsters")
             'Create all the subfolders and copy the information into them
             For Each u In myFileManager.Matches
                 Startup.Log("Directory created: \Published\Monsters\" & u.Name, False)

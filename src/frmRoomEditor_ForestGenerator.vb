@@ -121,7 +121,7 @@ Public Class frmRoomEditor_ForestGenerator
                 FM.FoundFiles.Add("Filename=" & Room.Information.Filename)
                 FM.FoundFiles.Add("World=" & TargetWorldName)
                 ' CStr on a Boolean writes True or False.
-                FM.FoundFiles.Add("StartingRoom=" & CStr(Room.Information.StartingRoom))
+                FM.FoundFiles.Add("StartRoom=" & CStr(Room.Information.StartingRoom))
                 FM.FoundFiles.Add("RoomDescription=" & Room.Information.Description)
 
                 'now the file have been gathid up save the room>

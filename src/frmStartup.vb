@@ -38,42 +38,10 @@ Public Class frmStartup
         If strPlayerName = "" Then Exit Sub
         Log("Creating player...", False)
         Player = New CPlayer
-        Player.Items.initArrays()
-        Player.PlayerInformation.Name = strPlayerName
-        Player.PlayerInformation.Room = Project.StartingRoom
-        Player.PlayerInformation.World = Project.StartingWorld
-        Log("Saving player information: " & strPlayerName, False)
-        Dim strTmpLine As String
-        ' Reading stops at the first "RoomName=" line; Substring(9) drops that prefix. With no
-        ' such line, RoomName stays unset.
-        FileOpen(1, Runtime.ProjectDirectory & "Worlds\" & Project.StartingWorld & "\" & Project.StartingRoom, OpenMode.Input, OpenAccess.Read, OpenShare.Default)
-        Dim bCheck As Boolean = False
-        Do Until EOF(1) Or bCheck = True
-            strTmpLine = LineInput(1)
-            If strTmpLine.StartsWith("RoomName=") = True Then
-                Player.PlayerInformation.RoomName = strTmpLine.Substring(9)
-                bCheck = True
-            End If
-        Loop
-        FileClose(1)
-        Log("Assigning default player stats...", False)
-        Player.PlayerInformation.Stats.Experiance = 0
-        Player.PlayerInformation.Stats.RequiredExperiance = 1000
-        Player.PlayerInformation.Stats.Health = 12
-        Player.PlayerInformation.Stats.HealthMAX = 22
-        Player.PlayerInformation.Stats.Gold = 25
-        Player.PlayerInformation.Stats.Level = 1
-        Player.PlayerInformation.Stats.Mana = 6
-        Player.PlayerInformation.Stats.ManaMAX = 15
-        Player.PlayerInformation.Stats.Agility = 3
-        Player.PlayerInformation.Stats.Defense = 2
-        Player.PlayerInformation.Stats.Power = 3
-        Player.PlayerInformation.Stats.Strength = 4
-        Player.PlayerInformation.Gender = CPlayer.E_GENDER.Male
+        Player.Create(strPlayerName)
         ' Changing the index raises comGender_SelectedIndexChanged, which also saves the new
         ' player.
         comGender.SelectedIndex = 0
-        Player.Save()
         Me.lstPlayers.Items.Add(strPlayerName)
         Log(strPlayerName & " saved.", False)
     End Sub
@@ -87,7 +55,7 @@ Public Class frmStartup
         Log("Deleting " & lstPlayers.SelectedItem, False)
         ' File.Delete does not fail when a file is already gone.
         File.Delete(Runtime.ProjectDirectory & "Players\" & lstPlayers.SelectedItem & ".information")
-        File.Delete(Runtime.ProjectDirectory & "Players\" & lstPlayers.SelectedItem & ".Items")
+        File.Delete(Runtime.ProjectDirectory & "Players\" & lstPlayers.SelectedItem & ".items")
         Me.lstPlayers.Items.RemoveAt(lstPlayers.SelectedIndex)
         MessageBox.Show("Player Deleted successfully!", "Delete Player", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub

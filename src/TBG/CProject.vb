@@ -58,6 +58,7 @@ Namespace TBG
 
         Sub LoadProject()
             Dim fSearcher As New CFileSearcher("*.information")
+            FoundPlayers.Clear()
             ' Only the top folder is searched; with several .information files, later ones
             ' overwrite earlier values.
             fSearcher.Search(Startup.Runtime.ProjectDirectory, False)
@@ -87,11 +88,15 @@ Namespace TBG
                         ' or "False", which reads back.
                         Startup.Project.useGUI = CBool(Value.Substring(7))
                     End If
+                    If Value.StartsWith("DosStyle=") Then Startup.Runtime.bDosMode = CBool(Value.Substring(9))
+                    If Value.StartsWith("InvalidDirection=") Then Startup.Project.Messages.InvalidDirection = Value.Substring(17)
+                    If Value.StartsWith("NPCDescription=") Then Startup.Project.Messages.NPCDescription = Value.Substring(15)
+                    If Value.StartsWith("ProjectVersion=") Then Startup.ProjectVersion = Value.Substring(15)
                 Loop
                 FileClose(1)
             Next
 
-            If Directory.Exists(Startup.Runtime.ProjectDirectory & "players") Then
+            If Directory.Exists(Startup.Runtime.ProjectDirectory & "Players") Then
                 fSearcher.Search(Startup.Runtime.ProjectDirectory & "Players", False)
 
                 Startup.Log("Generating Player list...", False)

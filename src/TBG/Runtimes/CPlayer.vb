@@ -51,6 +51,45 @@ Public Class CPlayer
 
     End Sub
 
+    ''' <summary>
+    ''' Makes a new player in the project's starting room with the default stats, and saves it.
+    ''' </summary>
+    Public Sub Create(ByVal Name As String)
+        Items.initArrays()
+        PlayerInformation.Name = Name
+        PlayerInformation.Room = Project.StartingRoom
+        PlayerInformation.World = Project.StartingWorld
+        Log("Saving player information: " & Name, False)
+        Dim strTmpLine As String
+        ' Reading stops at the first "Roomname=" line; Substring(9) drops that prefix. With no
+        ' such line, RoomName stays unset.
+        FileOpen(1, Runtime.ProjectDirectory & "Worlds\" & Project.StartingWorld & "\" & Project.StartingRoom, OpenMode.Input, OpenAccess.Read, OpenShare.Default)
+        Dim bCheck As Boolean = False
+        Do Until EOF(1) Or bCheck = True
+            strTmpLine = LineInput(1)
+            If strTmpLine.StartsWith("Roomname=") = True Then
+                PlayerInformation.RoomName = strTmpLine.Substring(9)
+                bCheck = True
+            End If
+        Loop
+        FileClose(1)
+        Log("Assigning default player stats...", False)
+        PlayerInformation.Stats.Experiance = 0
+        PlayerInformation.Stats.RequiredExperiance = 1000
+        PlayerInformation.Stats.Health = 12
+        PlayerInformation.Stats.HealthMAX = 22
+        PlayerInformation.Stats.Gold = 25
+        PlayerInformation.Stats.Level = 1
+        PlayerInformation.Stats.Mana = 6
+        PlayerInformation.Stats.ManaMAX = 15
+        PlayerInformation.Stats.Agility = 3
+        PlayerInformation.Stats.Defense = 2
+        PlayerInformation.Stats.Power = 3
+        PlayerInformation.Stats.Strength = 4
+        PlayerInformation.Gender = E_GENDER.Male
+        Save()
+    End Sub
+
     Public Sub Load(ByVal Playername As String)
 
         FileOpen(1, Runtime.ProjectDirectory & "Players\" & Playername & ".information", OpenMode.Input, OpenAccess.Read)

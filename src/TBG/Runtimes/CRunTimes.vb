@@ -29,7 +29,9 @@ Public Class CRunTimes
 
     ''' <summary>
     ''' Each call puts its text above everything already in the console, so the newest line is
-    ''' always first. Empty or Nothing text returns before the read-only state is touched.
+    ''' always first. Empty or Nothing text returns before the read-only state is touched. Lines
+    ''' joined by a lone carriage return are given a full line break, which the text box and a
+    ''' terminal both show.
     ''' </summary>
     Sub Print(ByVal information As String, Optional ByVal LogMessage As Boolean = False)
         'get the old text from the screen
@@ -38,6 +40,7 @@ Public Class CRunTimes
         If information = "" Or information = Nothing Then
             Exit Sub
         End If
+        information = information.Replace(vbCrLf, vbCr).Replace(vbCr, vbCrLf)
         'if we are not in dos mode we need to read only so we can expand the display
         FormAccess.txtConsole.ReadOnly = False
         ' The mode is read from startup.Runtime, not from this instance's bDosMode field.
@@ -45,7 +48,7 @@ Public Class CRunTimes
             Console.WriteLine(information)
         Else
             'we write it as a seperate line at the top of the textbox to create the illusion of a functional console :-)
-            FormAccess.txtConsole.Text = information & Chr(13) & oldtext
+            FormAccess.txtConsole.Text = information & vbCrLf & oldtext
         End If
         'set readonly back to on once it is written :)
         FormAccess.txtConsole.ReadOnly = True
@@ -105,13 +108,15 @@ Public Class CRunTimes
         Print(startup.ProjectName & " is a text based game that uses text commands to move yourself around in a world of text.")
     End Sub
     ''' <summary>
-    ''' When testing, only the runtime form is closed and the flag is reset. Otherwise End stops the
-    ''' whole process.
+    ''' When testing, only the runtime form is closed, a fresh one takes its place and the flags are
+    ''' reset, which also ends the DOS-style command loop. Otherwise End stops the whole process.
     ''' </summary>
     Sub Quit()
         If startup.Project.bTesting = True Then
             startup.Project.bTesting = False
+            startup.bEngineRunning = False
             FormAccess.Dispose()
+            FormAccess = New frmRuntime
         Else
             End
         End If
@@ -192,6 +197,26 @@ Public Class CRunTimes
         Else
             Print(startup.Project.Messages.InvalidDirection)
         End If
+    End Sub
+    ''' <summary>
+    ''' Starts the loaded player's game: the room from the player's saved world folder and room, a
+    ''' look around it, then the project's story, which Print stacks above the room in the window.
+    ''' </summary>
+    Sub StartGame()
+        Dim lineIn As String
+        Dim filecontent As String
+        ' The story is read line by line on file number 1 and joined with vbCr.
+        FileOpen(1, ProjectDirectory & startup.ProjectName & ".story", OpenMode.Input, OpenAccess.Read)
+        Do Until EOF(1) = True
+            lineIn = LineInput(1)
+            filecontent &= lineIn & vbCr
+        Loop
+        FileClose(1)
+        ' The first room comes from the loaded player's saved world folder and room.
+        startup.Room.Load(ProjectDirectory & "Worlds\" & startup.Player.PlayerInformation.World & "\", startup.Player.PlayerInformation.Room)
+        look()
+        Print(vbCr, False)
+        Print(filecontent, False)
     End Sub
     Sub ShowInventory()
         If startup.Player.Items.item.Count >= 1 Then

@@ -46,8 +46,7 @@ Public Class CMonster
     End Sub
     Sub New()
         FormAccess = Runtime.FormAccess
-        ' Load only appends to these lists and never clears them, so a second load into the same
-        ' instance repeats the skills.
+        ' Load empties these lists before it fills them.
         Skills.Skill = New ArrayList
         Skills.Category = New ArrayList
     End Sub
@@ -90,6 +89,9 @@ Public Class CMonster
     Public Sub Load(ByVal Monster As String, ByVal Race As String, Optional ByVal bNeedsProjectsFolder As Boolean = False)
         ' An empty or Nothing monster or race returns without loading anything.
         If Monster = "" Or Race = "" Then Exit Sub
+        Skills.Skill.Clear()
+        Skills.Category.Clear()
+        Information.Description = ""
         Dim m_FileManager As New TBG.Utility.CFileManager
         Dim data As String
         Dim Folder As String = Race
@@ -161,15 +163,14 @@ Public Class CMonster
         If Project.bTesting Or bNeedsProjectsFolder = True Then
             FileOpen(1, InstallDirectory & "Projects\" & ProjectName & "\Monsters\" & Race & "\" & Monster & "_Description", OpenMode.Input, OpenAccess.Read)
             Do Until EOF(1)
-                ' Each line gets vbCr appended and is added to whatever Description already holds,
-                ' so it is not cleared between loads.
-                Information.Description &= LineInput(1) & vbCr
+                ' Each line gets a line break appended.
+                Information.Description &= LineInput(1) & vbCrLf
             Loop
             FileClose(1)
         Else
             FileOpen(1, Folder & "\" & Monster & "_Description", OpenMode.Input, OpenAccess.Read)
             Do Until EOF(1)
-                Information.Description &= LineInput(1) & vbCr
+                Information.Description &= LineInput(1) & vbCrLf
             Loop
             FileClose(1)
         End If

@@ -149,6 +149,9 @@ Public Class CSkills
             CustomFol = Startup.Runtime.ProjectDirectory & "Skills\" & Category & "\"
         End If
         Fileman.LoadFile(Name, CustomFol)
+        Conditions.Clear()
+        Attributes.Clear()
+        Information.Description = ""
         ' Each Substring offset equals the length of its key, '=' included. For example,
         ' "Explanation=" is 12 characters. Renaming a key means changing its offset too.
         For Each Line As String In Fileman.FoundFiles
@@ -192,8 +195,7 @@ Public Class CSkills
                 Rates.Damage = Line.Substring(11)
             End If
 
-            ' Conditions and attributes are appended to the existing lists. Loading twice into one
-            ' instance duplicates them.
+            ' Conditions and attributes are appended to the lists emptied above.
             If Line.StartsWith("Condition=") Then
                 Conditions.Add(Line.Substring(10))
 
@@ -208,9 +210,8 @@ Public Class CSkills
         If IO.File.Exists(CustomFol & Name & "_Description") = True Then
             Fileman.LoadFile(Name & "_Description", CustomFol)
             For Each Line As String In Fileman.FoundFiles
-                ' Each line ends with Chr(13) only, and is appended to any description already
-                ' held.
-                Information.Description = Information.Description & Line & Chr(13)
+                ' Each line gets a line break appended.
+                Information.Description = Information.Description & Line & vbCrLf
             Next
         End If
     End Sub

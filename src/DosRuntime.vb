@@ -51,7 +51,14 @@ Module DosRuntime
             ' run; in a game, exit ends the process there.
             Do While (bEngineRunning = True)
                 Console.Write("Command: ")
-                txtCommandLine = Console.ReadLine
+                ' The line is read on another thread, so that window events, the battle's timer
+                ' among them, run while the player types.
+                Dim lineReader As Threading.Tasks.Task(Of String) = Threading.Tasks.Task.Run(Function() Console.ReadLine())
+                Do Until lineReader.IsCompleted
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(10)
+                Loop
+                txtCommandLine = lineReader.Result
                 Runtime.FormAccess.getCommand(txtCommandLine)
                 ' DoEvents lets window events run between commands.
                 Application.DoEvents()

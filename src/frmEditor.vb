@@ -300,9 +300,9 @@ Public Class frmEditor
             'Yes, Open up the story file and load it in. 
             FileOpen(1, Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\" & Startup.ProjectName & ".story", OpenMode.Input, OpenAccess.Read)
             Do While EOF(1) = False
-                ' LineInput drops the line ending, so each line gets vbCr back. The box ends with
-                ' one extra vbCr after the last line.
-                Me.txtStory.Text += LineInput(1) & vbCr
+                ' LineInput drops the line ending, so each line gets a line break back. The box ends
+                ' with one extra line break after the last line.
+                Me.txtStory.Text += LineInput(1) & vbCrLf
             Loop
             FileClose(1)
         Else
@@ -321,7 +321,7 @@ Public Class frmEditor
             'Yes, Open up the credits file and load it in.
             FileOpen(1, Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\" & Startup.ProjectName & ".credits", OpenMode.Input, OpenAccess.Read)
             Do While EOF(1) = False
-                Me.txtAboutProject.Text += LineInput(1) & vbCr
+                Me.txtAboutProject.Text += LineInput(1) & vbCrLf
             Loop
             FileClose(1)
         Else
@@ -340,6 +340,10 @@ Public Class frmEditor
     End Sub
 
     Private Sub txtAuthor_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAuthor.KeyDown
+        Startup.AuthorName = Me.txtAuthor.Text
+    End Sub
+
+    Private Sub txtAuthor_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAuthor.TextChanged
         Startup.AuthorName = Me.txtAuthor.Text
     End Sub
 

@@ -204,6 +204,7 @@ Public Class frmMonsterEditor
         lnkStrength.Text = Monster.Stats.Strength
         chkFleeable.Checked = Monster.Fleeable
         Dim skillName As String
+        lstMonsterSkills.Items.Clear()
         For Each skillName In Monster.Skills.Skill
             lstMonsterSkills.Items.Add(skillName)
         Next
@@ -321,9 +322,31 @@ Public Class frmMonsterEditor
 
         ' The index has to be read before the skill is removed, because IndexOf no longer finds it
         ' afterwards.
-        Monster.Skills.Category.Remove(Monster.Skills.Skill.IndexOf(lstMonsterSkills.SelectedItem))
+        Monster.Skills.Category.RemoveAt(Monster.Skills.Skill.IndexOf(lstMonsterSkills.SelectedItem))
         Monster.Skills.Skill.Remove(lstMonsterSkills.SelectedItem)
         lstMonsterSkills.Items.Remove(lstMonsterSkills.SelectedItem)
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the race's folder with every monster in it, once the user agrees.
+    ''' </summary>
+    Private Sub btnRacesRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRacesRemove.Click
+        Dim Race As String = comRaces.Text
+        If Race = "" Then
+            MessageBox.Show("Select a race to remove first!", "Failed to remove", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        ' MessageBox returns a DialogResult; its No has the same value as MsgBoxResult.No.
+        If MessageBox.Show("You are about to remove the race " & Race & " and every monster in it. Is this okay?", "Remove Race", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = MsgBoxResult.No Then Exit Sub
+        IO.Directory.Delete(InstallDirectory & "Projects\" & ProjectName & "\Monsters\" & Race, True)
+        comRaces.Items.Remove(Race)
+        comExistingRaces.Items.Remove(Race)
+        If comExistingRaces.Items.Count = 0 Then lstMonsters.Items.Clear()
+    End Sub
+
+    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
+        ' frmEditor waits while this editor is visible.
+        Me.Hide()
     End Sub
 
     Private Sub lstSkills_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstSkills.SelectedIndexChanged

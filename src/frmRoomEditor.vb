@@ -208,14 +208,17 @@ Public Class frmRoomEditor
 
     Private Sub comItemCategory_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comItemCategory.SelectedIndexChanged
         FillFiles(comItems, "Items\" & comItemCategory.Text)
+        If comItems.Items.Count >= 1 Then comItems.SelectedIndex = 0
     End Sub
 
     Private Sub comNPCCategory_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comNPCCategory.SelectedIndexChanged
         FillFiles(comNPCs, "NPC\" & comNPCCategory.Text)
+        If comNPCs.Items.Count >= 1 Then comNPCs.SelectedIndex = 0
     End Sub
 
     Private Sub comMonsterCategory_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comMonsterCategory.SelectedIndexChanged
         FillFiles(comMonsters, "Monsters\" & comMonsterCategory.Text)
+        If comMonsters.Items.Count >= 1 Then comMonsters.SelectedIndex = 0
     End Sub
 
     Private Sub Place(ByVal Choice As ComboBox, ByVal Category As ComboBox, ByVal Names As ArrayList, ByVal Categories As ArrayList, ByVal List As ListBox)

@@ -62,8 +62,29 @@ Public Class frmSkills
         Me.comCategories.SelectedItem = OpenDirectory
     End Sub
 
+    ''' <summary>
+    ''' Deletes the selected category's folder with every skill in it, once the user agrees.
+    ''' </summary>
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        Dim Category As String = Me.comCategories.Text
+        If Category = "" Then
+            MessageBox.Show("Select a category to delete first!", "Failed to delete", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
 
+        Dim Answer As MsgBoxResult
+        Answer = MessageBox.Show("You are about to delete the category " & Category & " and every skill in it. Is this okay?", "Delete Category", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If Answer = MsgBoxResult.No Then Exit Sub
+
+        System.IO.Directory.Delete(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Skills\" & Category, True)
+        Me.comCategories.Items.Remove(Category)
+        Me.lstSkills.Items.Clear()
+        If Me.comCategories.Items.Count >= 1 Then Me.comCategories.SelectedIndex = 0
+    End Sub
+
+    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
+        ' frmEditor and the monster editor wait while this designer is visible.
+        Me.Hide()
     End Sub
 
     Private Sub comCategories_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comCategories.SelectedIndexChanged
@@ -213,7 +234,14 @@ Public Class frmSkills
         Dim StartLoot As Integer = 0, FinishLoot As Integer, FinishLoot2 As Integer, StartLoot2 As Integer
         Dim Exists As Boolean
 
-        ' Boxes are only ever checked here; conditions that match no list item are skipped.
+        ' Every box is cleared first, then the loaded skill's are checked; conditions that match no
+        ' list item are skipped.
+        For StartLoot2 = 0 To Me.lstConditions.Items.Count - 1
+            Me.lstConditions.SetItemChecked(StartLoot2, False)
+        Next
+        For StartLoot2 = 0 To Me.lstAttributes.Items.Count - 1
+            Me.lstAttributes.SetItemChecked(StartLoot2, False)
+        Next
         For FinishLoot = StartLoot To Startup.Skill.Conditions.Count - 1
             Exists = False
             For StartLoot2 = 0 To Me.lstConditions.Items.Count - 1

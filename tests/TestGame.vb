@@ -3,15 +3,17 @@ Imports System.Threading
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Makes a small project in a new folder and points the engine at it as a test run from the editor
+''' Makes a small project afresh and points the engine at it as a test run from the editor
 ''' does: two rooms of one world joined by a door, a potion to find, an NPC with a greeting, and the
 ''' player Hero made in the starting room.
 ''' </summary>
 Module TestGame
     Public Function MakeProject() As String
-        Dim Root As String = Path.Combine(Path.GetTempPath(), "tbg" & Guid.NewGuid.ToString("N"))
+        ' The engine's own folder, as in the editor: a test run reads Projects\Demo beside it.
+        Dim Root As String = Application.StartupPath
         Dim Dir As String = Root & "/Projects/Demo/"
-        Directory.CreateDirectory(Root)
+        If Directory.Exists(Root & "/Projects") Then Directory.Delete(Root & "/Projects", True)
+        If Directory.Exists(Root & "/Published") Then Directory.Delete(Root & "/Published", True)
         Directory.SetCurrentDirectory(Root)
         Startup.InstallDirectory = Root & "\"
         Startup.ProjectName = "Demo"
@@ -36,7 +38,9 @@ Module TestGame
               "Status_EffectedObjects=0", "Status_EffectType=1", "UseableLocation=2")
         Write(Dir & "NPC/People/Bob", "Name=Bob", "Category=People", "InitialDialog=Greeting", "InitialCategory=Talk", "bInitialDialog=True")
         Write(Dir & "Dialogs/Talk/Greeting", "DialogName=Greeting", "DialogCategory=Talk", "Hello traveller!")
-        Directory.CreateDirectory(Dir & "Players")
+        For Each Folder As String In {"Players", "Monsters", "Skills"}
+            Directory.CreateDirectory(Dir & Folder)
+        Next
         Startup.Player = New CPlayer
         Startup.Player.Create("Hero")
         Return Dir
@@ -57,27 +61,39 @@ Module TestGame
     End Function
 
     ''' <summary>
-    ''' Runs Action while answering the first dialog that opens (a message or an input box) as a
-    ''' person would: Typed goes into its text box, then its button for Answer is pressed.
+    ''' Runs Action while answering each dialog that it opens as a person would, one reply a dialog
+    ''' in turn: an input box gets the reply typed and OK, a message box the button that the reply
+    ''' names, or Yes when it is empty.
     ''' </summary>
-    Public Sub Answering(ByVal Answer As DialogResult, ByVal Typed As String, ByVal Action As Action)
+    Public Sub Answering(ByVal Action As Action, ByVal ParamArray Replies() As String)
         Dim Before As New ArrayList(Application.OpenForms)
+        Dim Answered As New ArrayList
         Dim Clock As New System.Windows.Forms.Timer
-        Clock.Interval = 200
+        Clock.Interval = 100
         AddHandler Clock.Tick, Sub()
                                    For Each Dialog As Form In Application.OpenForms
-                                       If Before.Contains(Dialog) Or Not Dialog.Modal Then Continue For
-                                       Clock.Stop()
+                                       If Before.Contains(Dialog) Or Answered.Contains(Dialog) Or Not Dialog.Modal Or Answered.Count >= Replies.Length Then Continue For
+                                       Dim Reply As String = Replies(Answered.Count)
+                                       Answered.Add(Dialog)
+                                       Dim Typed As Boolean = False
                                        For Each Box As Control In Descendants(Dialog)
-                                           If TypeOf Box Is TextBox Then Box.Text = Typed
+                                           If TypeOf Box Is TextBox Then
+                                               Box.Text = Reply
+                                               Typed = True
+                                           End If
                                        Next
-                                       Dialog.DialogResult = Answer
+                                       If Typed Then
+                                           Dialog.DialogResult = DialogResult.OK
+                                       Else
+                                           Dialog.DialogResult = [Enum].Parse(GetType(DialogResult), If(Reply = "", "Yes", Reply))
+                                       End If
                                        Exit For
                                    Next
                                End Sub
         Clock.Start()
         Action()
         Clock.Dispose()
+        Assert.Equal(Replies.Length, Answered.Count)
     End Sub
 
     Private Function Descendants(ByVal Parent As Control) As ArrayList

@@ -45,7 +45,7 @@ Public Class CFileSearcher
     Sub New(Optional ByVal filefilter As String = "*.*")
         ' The pattern goes straight to GetFiles. A three-character extension such as "*.txt" also
         ' matches longer ones like ".txte", which is the false match noted above.
-        FileFilter = filefilter
+        Me.FileFilter = filefilter
     End Sub
 
     ''' <summary>

@@ -144,7 +144,7 @@ Public Class CSkills
         Dim CustomFol As String
 
         If bNeedsProjectsFolder = True Then
-            CustomFol = "Projects\" & Startup.ProjectName & "\Skills\" & Category & "\"
+            CustomFol = Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Skills\" & Category & "\"
         Else
             CustomFol = Startup.Runtime.ProjectDirectory & "Skills\" & Category & "\"
         End If

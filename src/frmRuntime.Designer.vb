@@ -149,7 +149,6 @@ Partial Class frmRuntime
         '
         'frmRuntime
         '
-        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(792, 548)
         Me.Controls.Add(Me.txtCommand)
         Me.Controls.Add(Me.grpControl)

@@ -63,10 +63,12 @@ Partial Class frmRuntime
         Me.txtConsole.BackColor = System.Drawing.Color.Black
         Me.txtConsole.Dock = System.Windows.Forms.DockStyle.Fill
         Me.txtConsole.ForeColor = System.Drawing.Color.Silver
+        Me.txtConsole.Location = New System.Drawing.Point(3, 16)
         Me.txtConsole.Multiline = True
         Me.txtConsole.Name = "txtConsole"
         Me.txtConsole.ReadOnly = True
         Me.txtConsole.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txtConsole.Size = New System.Drawing.Size(578, 493)
         Me.txtConsole.TabIndex = 2
         '
         'grpControl

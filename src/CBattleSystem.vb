@@ -188,6 +188,10 @@ Public Class CBattleSystem
             Player.bDead = True
             FinishBattle()
             sendMessage("You have been killed by the " & Attacker.Information.Name & "!", True)
+            ' The message stays on screen a few seconds; then the game ends as "exit" ends it, and
+            ' the dead player is not saved.
+            Startup.wait(3)
+            Startup.Runtime.Quit()
         End If
     End Sub
 

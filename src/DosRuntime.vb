@@ -1,6 +1,12 @@
 Imports System.IO
 
 Module DosRuntime
+    ''' <summary>
+    ''' The console line being read. A test run that ends while it is read leaves it here, and the
+    ''' next read takes it, so that no typed line goes to a reader that nobody asks.
+    ''' </summary>
+    Private lineReader As Threading.Tasks.Task(Of String)
+
     Public Sub StartProject()
         Dim s As String = Diagnostics.Process.GetCurrentProcess.MainModule.ModuleName
         Dim App As String = IO.Path.GetFileNameWithoutExtension(s)
@@ -21,7 +27,7 @@ Module DosRuntime
             runtimeGame.Search(Runtime.ProjectDirectory & "Players", False)
             Do While (bFileExists = False)
                 Console.WriteLine("Enter your name: ")
-                playername = Console.ReadLine()
+                playername = ReadLine()
                 For Each fi In runtimeGame.Matches
                     ' A player's save is the typed name plus ".information"; the prompt repeats
                     ' until such a file is found.
@@ -32,7 +38,7 @@ Module DosRuntime
                 Next fi
                 If (bFileExists = False) Then
                     Console.WriteLine("Name was not found! Do you want to create a new character? {y/n}")
-                    ContinueString = Console.ReadLine()
+                    ContinueString = ReadLine()
                     If (ContinueString.ToLower = "y") Then
                         Player = New TBG.Runtimes.CPlayer
                         Player.Create(playername)
@@ -51,14 +57,9 @@ Module DosRuntime
             ' run; in a game, exit ends the process there.
             Do While (bEngineRunning = True)
                 Console.Write("Command: ")
-                ' The line is read on another thread, so that window events, the battle's timer
-                ' among them, run while the player types.
-                Dim lineReader As Threading.Tasks.Task(Of String) = Threading.Tasks.Task.Run(Function() Console.ReadLine())
-                Do Until lineReader.IsCompleted
-                    Application.DoEvents()
-                    Threading.Thread.Sleep(10)
-                Loop
-                txtCommandLine = lineReader.Result
+                txtCommandLine = ReadLine()
+                ' Nothing comes when the run ended while the player typed, as a death ends it.
+                If txtCommandLine Is Nothing Then Exit Do
                 Runtime.FormAccess.getCommand(txtCommandLine)
                 ' DoEvents lets window events run between commands.
                 Application.DoEvents()
@@ -67,5 +68,21 @@ Module DosRuntime
             Directory.CreateDirectory(Runtime.ProjectDirectory & "Players")
         End If
     End Sub
+
+    ''' <summary>
+    ''' Reads the next console line on another thread, so that window events, the battle's timer
+    ''' among them, run while the player types. Nothing is returned when the run ends first.
+    ''' </summary>
+    Private Function ReadLine() As String
+        Dim bRunning As Boolean = bEngineRunning
+        If lineReader Is Nothing Then lineReader = Threading.Tasks.Task.Run(Function() Console.ReadLine())
+        Do Until lineReader.IsCompleted Or bEngineRunning <> bRunning
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        If Not lineReader.IsCompleted Then Return Nothing
+        ReadLine = lineReader.Result
+        lineReader = Nothing
+    End Function
 
 End Module

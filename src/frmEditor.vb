@@ -91,6 +91,7 @@ Public Class frmEditor
         System.IO.Directory.CreateDirectory(strDir & "\Dialogs\")
         System.IO.Directory.CreateDirectory(strDir & "\Monsters\")
         System.IO.Directory.CreateDirectory(strDir & "\Skills\")
+        System.IO.Directory.CreateDirectory(strDir & "\Players\")
 
         Me.lstProjects.Items.Add(strProjectName)
 

@@ -34,13 +34,30 @@ Public Class frmMonsterEditor
             comExistingRaces.SelectedIndex = 0
         End If
 
+        NewMonster()
+
+
+        filemanager = New TBG.Utility.CFileManager
+
+        filemanager.FindFolders("Projects\" & ProjectName & "\Skills\")
+
+        Dim cats As String
+        For Each cats In filemanager.FoundFolders
+            comCategories.Items.Add(cats)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Starts a new monster with the editor's defaults and shows them on the form, as when the
+    ''' editor opens.
+    ''' </summary>
+    Private Sub NewMonster()
         ' Index 2 is "Animal", matching the default gender given to the new monster below.
         comGenders.SelectedIndex = 2
 
         Monster = New CMonster()
 
-        ' These defaults mirror the initial texts of the stat links, the message boxes and the
-        ' checkbox in the designer. Change both places together.
+        ' These defaults are shown on the form below.
         Monster.Information.Attack_Message = " attacks you!"
         Monster.Information.Death_Message = " dies."
         Monster.Information.Gender = CMonster.e_Gender.Animal
@@ -56,16 +73,19 @@ Public Class frmMonsterEditor
         Monster.Stats.Strength = 2
         Monster.Stats.Defense = 2
         Monster.Fleeable = True
-
-
-        filemanager = New TBG.Utility.CFileManager
-
-        filemanager.FindFolders("Projects\" & ProjectName & "\Skills\")
-
-        Dim cats As String
-        For Each cats In filemanager.FoundFolders
-            comCategories.Items.Add(cats)
-        Next
+        txtName.Text = "MonsterName"
+        txtDescription.Text = ""
+        txtAttackMessage.Text = Monster.Information.Attack_Message
+        txtDeathMessage.Text = Monster.Information.Death_Message
+        lnkHP.Text = Monster.Stats.HPMAX
+        lnkMP.Text = Monster.Stats.MPMAX
+        lnkAgility.Text = Monster.Stats.Agility
+        lnkPower.Text = Monster.Stats.Power
+        lnkStrength.Text = Monster.Stats.Strength
+        lnkDefense.Text = Monster.Stats.Defense
+        txtExp.Text = 15
+        chkFleeable.Checked = True
+        lstMonsterSkills.Items.Clear()
     End Sub
 
     Private Sub lnkHP_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkHP.LinkClicked
@@ -282,7 +302,7 @@ Public Class frmMonsterEditor
     End Sub
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
-        Monster = New CMonster
+        NewMonster()
     End Sub
 
     Private Sub comCategories_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comCategories.SelectedIndexChanged

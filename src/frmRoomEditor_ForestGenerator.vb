@@ -110,6 +110,12 @@ Public Class frmRoomEditor_ForestGenerator
                 Room.Information.StartingRoom = False
                 Room.Information.World = TargetWorldName
                 Room.Information.Description = RandomDescription(E_FORESTSTYLE.STANDARD_FOREST)
+                ' Doors lead to the neighbouring cells, north being y - 1 and west x - 1; none lead
+                ' past the edge.
+                If y > 1 Then Room.Information.Doors.North.LinkedRoom = txtName.Text & "_" & CStr(x) & "x" & CStr(y - 1)
+                If y < CInt(comSizeY.Text) Then Room.Information.Doors.South.LinkedRoom = txtName.Text & "_" & CStr(x) & "x" & CStr(y + 1)
+                If x < CInt(comSizeX.Text) Then Room.Information.Doors.East.LinkedRoom = txtName.Text & "_" & CStr(x + 1) & "x" & CStr(y)
+                If x > 1 Then Room.Information.Doors.West.LinkedRoom = txtName.Text & "_" & CStr(x - 1) & "x" & CStr(y)
 
 
                 Dim FM As New CFileManager
@@ -133,15 +139,19 @@ Public Class frmRoomEditor_ForestGenerator
                 'save all doors!
                 If Room.Information.Doors.North.LinkedRoom <> "" Then
                     FM.FoundFiles.Add("DoorNorthLinked=" & Room.Information.Doors.North.LinkedRoom)
+                    FM.FoundFiles.Add("DoorNorthLinkedWorld=" & TargetWorldName)
                 End If
                 If Room.Information.Doors.South.LinkedRoom <> "" Then
                     FM.FoundFiles.Add("DoorSouthLinked=" & Room.Information.Doors.South.LinkedRoom)
+                    FM.FoundFiles.Add("DoorSouthLinkedWorld=" & TargetWorldName)
                 End If
                 If Room.Information.Doors.East.LinkedRoom <> "" Then
                     FM.FoundFiles.Add("DoorEastLinked=" & Room.Information.Doors.East.LinkedRoom)
+                    FM.FoundFiles.Add("DoorEastLinkedWorld=" & TargetWorldName)
                 End If
                 If Room.Information.Doors.West.LinkedRoom <> "" Then
                     FM.FoundFiles.Add("DoorWestLinked=" & Room.Information.Doors.West.LinkedRoom)
+                    FM.FoundFiles.Add("DoorWestLinkedWorld=" & TargetWorldName)
                 End If
 
                 'Save the room data file

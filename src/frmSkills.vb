@@ -112,6 +112,8 @@ Public Class frmSkills
         ' The new object must exist before the boxes below are reset, because their CheckedChanged
         ' handlers write into Startup.Skill.
         Startup.Skill = New CSkills
+        ' Fires comEvadeMessage_SelectedIndexChanged, so the combo shows the new skill's Missed.
+        Me.comEvadeMessage.SelectedIndex = 0
         Me.txtSkillName.Text = Nothing
         Me.txtMPCost.Text = 0
         Me.txtExplanation.Text = " uses this skill!"
@@ -194,8 +196,9 @@ Public Class frmSkills
             Exit Sub
         End If
 
-        ' Only text fields are copied here; check boxes, lists and the evade message are pushed
-        ' into the skill by their own handlers.
+        ' Only text fields and the category shown are copied here; check boxes, lists and the
+        ' evade message are pushed into the skill by their own handlers.
+        Startup.Skill.Information.Category = Me.comCategories.Text
         Startup.Skill.Information.Description = Me.txtDescription.Text
         Startup.Skill.Information.Explanation = Me.txtExplanation.Text
         Startup.Skill.Information.Name = Me.txtSkillName.Text
@@ -205,6 +208,7 @@ Public Class frmSkills
         Startup.Skill.Rates.Success = Me.txtSuccess.Text
 
         Startup.Skill.Save()
+        If Not Me.lstSkills.Items.Contains(Startup.Skill.Information.Name) Then Me.lstSkills.Items.Add(Startup.Skill.Information.Name)
     End Sub
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
@@ -219,6 +223,8 @@ Public Class frmSkills
         Me.txtSkillName.Text = Startup.Skill.Information.Name
         Me.txtMPCost.Text = Startup.Skill.Information.MPCost
         Me.txtExplanation.Text = Startup.Skill.Information.Explanation
+        Me.txtSuccess.Text = Startup.Skill.Rates.Success
+        Me.txtDamage.Text = Startup.Skill.Rates.Damage
 
         ' This and the check-box assignments below fire their change handlers, which write the
         ' same loaded values back into the skill.

@@ -25,7 +25,10 @@ Public Class frmStartup
         ' The Load button is moved to the middle because Custom is hidden.
         btnLoad.Location = New Point(80, 56)
         btnCustom.Visible = False
+        ' The mode stays as the editor's box or the game's start set it, saved or not.
+        Dim bDosMode As Boolean = Runtime.bDosMode
         Project.LoadProject()
+        Runtime.bDosMode = bDosMode
         Me.Text = ProjectName & " " & ProjectVersion
         Log("Generating Player list...", False)
         For Each strTmpPlayer As String In Project.FoundPlayers

@@ -60,7 +60,10 @@ Public Class BattleTests
         Assert.Contains("You have been killed by the Ogre!", Window.txtConsole.Text)
         Assert.Contains("Ogre bites!", Window.txtConsole.Text)
         Assert.True(Startup.BattleSystem.bBattleFinished)
-        Window.Dispose()
+        ' The test run has ended, as "exit" ends it, and the dead player was not saved.
+        Assert.False(Startup.Project.bTesting)
+        Assert.True(Window.IsDisposed)
+        Assert.Contains("Health=12", File.ReadAllText(Dir & "Players/Hero.information"))
     End Sub
 
     <Fact>

@@ -17,6 +17,26 @@ Public Class EditorFixesTests
     End Sub
 
     <Fact>
+    Public Sub SkillDesignerSavesIntoTheCategoryShownAndLoadsItsRates()
+        Dim Dir As String = MakeProject()
+        Write(Dir & "Skills/Magic/Ice", "Name=Ice", "SuccessRate=65", "DamageRate=7")
+        Dim Designer As New frmSkills
+        Designer.Show()
+        Designer.txtSkillName.Text = "Fire"
+        Designer.txtSuccess.Text = "80"
+        Designer.txtDamage.Text = "12"
+        Designer.MenuItem4.PerformClick()
+        Assert.Contains("Fire", Designer.lstSkills.Items.Cast(Of String))
+        Designer.lstSkills.SelectedItem = "Ice"
+        Designer.MenuItem3.PerformClick()
+        Designer.lstSkills.SelectedItem = "Fire"
+        Designer.MenuItem3.PerformClick()
+        Assert.Equal("80", Designer.txtSuccess.Text)
+        Assert.Equal("12", Designer.txtDamage.Text)
+        Designer.Hide()
+    End Sub
+
+    <Fact>
     Public Sub LoadingASecondSkillShowsOnlyItsOwnConditions()
         Dim Dir As String = MakeProject()
         Write(Dir & "Skills/Magic/Fire", "Name=Fire", "Condition=Poison", "Attribute=Flame")
@@ -81,6 +101,9 @@ Public Class EditorFixesTests
         Assert.Equal(0, Editor.lstMonsterSkills.Items.Count)
         Assert.Equal(0, Editor.Monster.Skills.Skill.Count)
         Assert.Equal("A bat." & vbCrLf, Editor.Monster.Information.Description)
+        Editor.MenuItem2.PerformClick()
+        Assert.Equal("MonsterName", Editor.txtName.Text)
+        Assert.Equal(6, Editor.Monster.Stats.MP)
         Editor.Hide()
     End Sub
 End Class

@@ -6,6 +6,8 @@ Public Class EditorTests
         Dim Editor As New frmEditor
         Editor.Show()
         Answering(Sub() Editor.mnuProjectNew.PerformClick(), "Quest", "Tester")
+        ' A DOS-style test run starts only where the Players folder already exists.
+        Assert.True(Directory.Exists(Startup.InstallDirectory & "Projects/Quest/Players"))
         Startup.Project.Messages.InvalidDirection = ""
         Write(Startup.InstallDirectory & "Projects/Quest/Quest.story", "Chapter one", "Chapter two")
         Write(Startup.InstallDirectory & "Projects/Quest/Quest.credits", "By Tester")
@@ -96,6 +98,11 @@ Public Class EditorTests
         Assert.Equal("Oak", Startup.Room.Information.Name)
         Assert.Equal("Main", Startup.Room.Information.World)
         Assert.False(Startup.Room.Information.StartingRoom)
+        Startup.Player.PlayerInformation.World = "Main"
+        Assert.False(Startup.Player.Walk(CPlayer.E_DIRECTION.EAST))
+        Assert.True(Startup.Player.Walk(CPlayer.E_DIRECTION.NORTH))
+        Assert.True(Startup.Player.Walk(CPlayer.E_DIRECTION.WEST))
+        Assert.Equal("Oak_7x9", Startup.Player.PlayerInformation.Room)
         Generator.Dispose()
     End Sub
 

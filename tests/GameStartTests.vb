@@ -33,8 +33,11 @@ Public Class GameStartTests
     <Fact>
     Public Sub NewPlayerStandsInTheStartingRoomAndDeleteRemovesItsFiles()
         Dim Dir As String = MakeProject()
+        File.AppendAllText(Dir & "Demo.information", "DosStyle=True" & vbLf)
         Dim Window As New frmStartup
         Window.Show()
+        ' A test run keeps the mode that the editor's box shows, whatever was saved.
+        Assert.False(Startup.Runtime.bDosMode)
         Answering(Sub() Window.btnCreate.PerformClick(), "Newbie")
         Assert.Contains("Newbie", Window.lstPlayers.Items.Cast(Of String))
         Assert.Contains("RoomName=Great Hall", File.ReadAllText(Dir & "Players/Newbie.information"))
@@ -65,7 +68,7 @@ Public Class GameStartTests
         End Try
         Assert.True(File.Exists(Dir & "Players/Newbie.information"))
         Assert.Contains("Once upon a time" & vbCrLf & "there was a hall.", Output.ToString)
-        Assert.Contains("A cold hall.", Output.ToString)
+        Assert.True(Output.ToString.IndexOf("there was a hall.") < Output.ToString.IndexOf("A cold hall."))
         Assert.False(Startup.Project.bTesting)
         Assert.False(Startup.bEngineRunning)
     End Sub

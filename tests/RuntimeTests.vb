@@ -56,6 +56,8 @@ Public Class RuntimeTests
         Assert.Contains("Item used.", Used)
         Assert.Contains("You feel better.", Used)
         Assert.Equal(Health + 5, Startup.Player.PlayerInformation.Stats.Health)
+        Assert.Equal(0, Window.comItems.Items.Count)
+        Assert.Contains("Please specify which item", Run(Window, "use"))
         Window.Dispose()
     End Sub
 

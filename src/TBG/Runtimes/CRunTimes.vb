@@ -200,7 +200,8 @@ Public Class CRunTimes
     End Sub
     ''' <summary>
     ''' Starts the loaded player's game: the room from the player's saved world folder and room, a
-    ''' look around it, then the project's story, which Print stacks above the room in the window.
+    ''' look around it and the project's story, which comes first in the console and which Print
+    ''' stacks above the room in the window.
     ''' </summary>
     Sub StartGame()
         Dim lineIn As String
@@ -214,9 +215,10 @@ Public Class CRunTimes
         FileClose(1)
         ' The first room comes from the loaded player's saved world folder and room.
         startup.Room.Load(ProjectDirectory & "Worlds\" & startup.Player.PlayerInformation.World & "\", startup.Player.PlayerInformation.Room)
-        look()
+        If bDosMode = False Then look()
         Print(vbCr, False)
         Print(filecontent, False)
+        If bDosMode = True Then look()
     End Sub
     Sub ShowInventory()
         If startup.Player.Items.item.Count >= 1 Then
@@ -283,9 +285,12 @@ Public Class CRunTimes
     End Sub
 
     Sub use(ByVal command As String)
-        ' Substring(4) drops a "use " prefix. A command shorter than 4 characters throws
-        ' ArgumentOutOfRangeException.
-        If startup.Player.UseItem(command.Substring(4)) = True Then
+        ' Substring(4) drops a "use " prefix; "use" alone names no item.
+        If command.Length <= 4 Then
+            Print("Please specify which item you want to use. Use the 'Inv' command to see what you have.")
+        ElseIf startup.Player.UseItem(command.Substring(4)) = True Then
+            ' The used item is gone from the inventory, so it leaves the controller's list too.
+            FormAccess.comItems.Items.Remove(command.Substring(4))
             Print("Item used.")
         Else
             Print("You don't have that item.")

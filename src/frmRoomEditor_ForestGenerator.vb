@@ -93,7 +93,9 @@ Public Class frmRoomEditor_ForestGenerator
         finalsize = CInt(comSizeX.Text)
         finalsize *= CDbl(comSizeY.Text)
 
-        ' Value rises by one per room, so it reaches Maximum when the last file is saved.
+        ' Value rises by one per room from 0, also in a second generation, so it reaches Maximum
+        ' when the last file is saved.
+        ForestProgress.Value = 0
         ForestProgress.Maximum = finalsize
 
         Dim x As Integer

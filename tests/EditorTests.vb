@@ -94,6 +94,8 @@ Public Class EditorTests
         Generator.Show()
         Generator.txtName.Text = "Oak"
         Answering(Sub() Generator.btnGenerate.PerformClick(), "OK")
+        ' A second generation in the same window starts its progress afresh.
+        Answering(Sub() Generator.btnGenerate.PerformClick(), "OK")
         Startup.Room.Load(Dir & "Worlds/Main", "Oak_8x10")
         Assert.Equal("Oak", Startup.Room.Information.Name)
         Assert.Equal("Main", Startup.Room.Information.World)

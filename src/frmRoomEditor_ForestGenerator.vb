@@ -108,16 +108,16 @@ Public Class frmRoomEditor_ForestGenerator
                 Room = New CRoom()
                 Room.Information.Name = txtName.Text
                 ' There is one file per cell. Forest "Oak" at x=3, y=7 is saved as "Oak_3x7".
-                Room.Information.Filename = txtName.Text & "_" & CStr(x) & "x" & CStr(y)
+                Room.Information.Filename = CellFilename(x, y)
                 Room.Information.StartingRoom = False
                 Room.Information.World = TargetWorldName
                 Room.Information.Description = RandomDescription(E_FORESTSTYLE.STANDARD_FOREST)
                 ' Doors lead to the neighbouring cells, north being y - 1 and west x - 1; none lead
                 ' past the edge.
-                If y > 1 Then Room.Information.Doors.North.LinkedRoom = txtName.Text & "_" & CStr(x) & "x" & CStr(y - 1)
-                If y < CInt(comSizeY.Text) Then Room.Information.Doors.South.LinkedRoom = txtName.Text & "_" & CStr(x) & "x" & CStr(y + 1)
-                If x < CInt(comSizeX.Text) Then Room.Information.Doors.East.LinkedRoom = txtName.Text & "_" & CStr(x + 1) & "x" & CStr(y)
-                If x > 1 Then Room.Information.Doors.West.LinkedRoom = txtName.Text & "_" & CStr(x - 1) & "x" & CStr(y)
+                If y > 1 Then Room.Information.Doors.North.LinkedRoom = CellFilename(x, y - 1)
+                If y < CInt(comSizeY.Text) Then Room.Information.Doors.South.LinkedRoom = CellFilename(x, y + 1)
+                If x < CInt(comSizeX.Text) Then Room.Information.Doors.East.LinkedRoom = CellFilename(x + 1, y)
+                If x > 1 Then Room.Information.Doors.West.LinkedRoom = CellFilename(x - 1, y)
 
 
                 Dim FM As New CFileManager
@@ -173,6 +173,13 @@ Public Class frmRoomEditor_ForestGenerator
                          MessageBoxIcon.Information)
 
     End Sub
+
+    ''' <summary>
+    ''' The file of the forest's room at x, y, which the doors of its neighbours name too.
+    ''' </summary>
+    Private Function CellFilename(ByVal x As Integer, ByVal y As Integer) As String
+        Return txtName.Text & "_" & CStr(x) & "x" & CStr(y)
+    End Function
 
     ''' <summary>
     ''' Only STANDARD_FOREST adds an entry. For any other style the list is empty and Next(0, -1)

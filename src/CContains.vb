@@ -1,7 +1,7 @@
 Module CContains
     ''' <summary>
     ''' Builds a run of characters that must match the start of WordToFind, ignoring case; a
-    ''' mismatch clears the run and starts over.
+    ''' mismatch shortens the run from its front until it matches again.
     ''' </summary>
     Public Function LineContains(ByVal SearchString As String, ByVal WordToFind As String) As Boolean
         Dim i As Integer = 1
@@ -18,8 +18,12 @@ Module CContains
                 Contains = True
             Else
                 Contains = False
-                Chk = ""
-                i = 0
+                ' The run drops its first characters until it is a start of WordToFind again, so
+                ' a partial match does not hide an occurrence that begins inside it.
+                Do Until Chk.ToLower = WordToFind.ToLower.Substring(0, Chk.Length)
+                    Chk = Chk.Substring(1)
+                Loop
+                i = Chk.Length
             End If
             ' Capping i at the word length keeps Substring within bounds.
             If (i < (WordToFind.Length)) Then i += 1 Else i = WordToFind.Length

@@ -40,6 +40,7 @@ Public Class CMonster
     End Structure
     Private m_form As frmRuntime
     Sub New(ByVal Owner As frmRuntime)
+        FormAccess = Owner
         m_form = FormAccess
         Skills.Skill = New ArrayList
         Skills.Category = New ArrayList

@@ -82,19 +82,19 @@ Public Class CNPC
         m_FileManager.LoadFile(Information.Dialog.Name, "Projects\" & ProjectName & "\Dialogs\" & Information.Dialog.Category)
         For Each Data In m_FileManager.FoundFiles
             If Data.StartsWith("DialogName=") Then
-                NPC.Information.Dialog.Name = Data.Substring(11)
+                Information.Dialog.Name = Data.Substring(11)
             ElseIf Data.StartsWith("DialogCategory=") Then
-                NPC.Information.Dialog.Category = Data.Substring(15)
+                Information.Dialog.Category = Data.Substring(15)
             ElseIf Data.StartsWith("Command=") Then
                 ' Commands, dialogs and categories are appended in file order, so entry i in each
                 ' list belongs to the same step.
-                NPC.Information.Dialog.Executed_Command.Add(Data.Substring(8))
+                Information.Dialog.Executed_Command.Add(Data.Substring(8))
             ElseIf Data.StartsWith("Dialog=") Then
-                NPC.Information.Dialog.Executed_Dialog.Add(Data.Substring(7))
+                Information.Dialog.Executed_Dialog.Add(Data.Substring(7))
             ElseIf Data.StartsWith("Category=") Then
-                NPC.Information.Dialog.Executed_DialogCategory.Add(Data.Substring(9))
+                Information.Dialog.Executed_DialogCategory.Add(Data.Substring(9))
             Else
-                NPC.Information.Dialog.Dialog = Data
+                Information.Dialog.Dialog = Data
             End If
         Next
 

@@ -82,7 +82,8 @@ Module Startup
         Loop Until DateTime.Now.Subtract(time1).TotalSeconds >= seconds
     End Sub
     Public Function Rand(ByVal min As Integer, ByVal max As Integer) As Integer
-        Dim rnd As New Random
+        ' One generator serves every call; new time-seeded ones in quick succession repeat values.
+        Static rnd As New Random
         Dim ret As Integer
         ' Random.Next excludes max, so Rand(1, 6) returns 1 to 5.
         ret = rnd.Next(min, max)

@@ -21,6 +21,7 @@ Public Class frmCustomPlayer
         comRooms.SelectedItem = Project.StartingRoom
         If IO.File.Exists(InstallDirectory & "Projects\" & ProjectName & "\custom.player") = True Then
             Dim linee As String
+            Dim SavedRoom As String
 
             ' File number 1 is also used by btnLoad_Click, so it must be closed before that
             ' handler runs.
@@ -33,7 +34,7 @@ Public Class frmCustomPlayer
                     txtName.Text = linee.Substring(5)
                 End If
                 If linee.StartsWith("Room=") = True Then
-                    comRooms.SelectedItem = linee.Substring(5)
+                    SavedRoom = linee.Substring(5)
                 End If
                 If linee.StartsWith("World=") = True Then
                     comWorlds.SelectedItem = linee.Substring(6)
@@ -64,6 +65,8 @@ Public Class frmCustomPlayer
                 End If
             Loop
             FileClose(1)
+            ' The room is chosen once the world line, which refills the rooms, has been read.
+            If SavedRoom <> "" Then comRooms.SelectedItem = SavedRoom
         End If
     End Sub
 
@@ -96,6 +99,7 @@ Public Class frmCustomPlayer
         Player.PlayerInformation.Room = comRooms.Text
         Player.PlayerInformation.World = comWorlds.Text
         Player.PlayerInformation.Stats.Agility = txtAgility.Text
+        Player.PlayerInformation.Stats.Defense = txtDefense.Text
         Player.PlayerInformation.Stats.Gold = txtGold.Text
         Player.PlayerInformation.Stats.Health = txtHealth.Text
         Player.PlayerInformation.Stats.HealthMAX = txtMaxHealth.Text

@@ -216,7 +216,7 @@ Partial Class frmEditor
         'mnuProjectExit
         '
         Me.mnuProjectExit.Index = 9
-        Me.mnuProjectExit.Shortcut = System.Windows.Forms.Shortcut.CtrlX
+        Me.mnuProjectExit.Shortcut = System.Windows.Forms.Shortcut.CtrlQ
         Me.mnuProjectExit.Text = "Exit"
         '
         'mnuEditors

@@ -67,6 +67,11 @@ Public Class frmEditor
         ' InputBox returns an empty string on Cancel, so Cancel and a blank name both stop here
         ' before anything is created.
         If strProjectName = "" Then Exit Sub
+        ' An existing project keeps its folder and settings; it is loaded from the list instead.
+        If System.IO.Directory.Exists(Startup.InstallDirectory & "Projects\" & strProjectName) Then
+            Windows.Forms.MessageBox.Show("A project named " & strProjectName & " already exists. Load it from the project list instead.", "New Project", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
 
         'Now ask for the Avaliable Author. 
         strAuthorName = InputBox("Enter your name.", "Author Creation.")
@@ -82,8 +87,6 @@ Public Class frmEditor
         'Create the needed directory structure
         Dim strDir As String = Startup.InstallDirectory & "Projects\" & strProjectName
         Startup.Log("Creating project directory structure.", False)
-        ' CreateDirectory raises no error for a folder that already exists, so an existing project
-        ' name carries on into that folder.
         System.IO.Directory.CreateDirectory(strDir)
         System.IO.Directory.CreateDirectory(strDir & "\Items\")
         System.IO.Directory.CreateDirectory(strDir & "\Worlds\")
@@ -100,6 +103,12 @@ Public Class frmEditor
         'Set the project information
         Me.statsProject.Text = "Current Project: " & strProjectName
         Startup.ProjectName = strProjectName
+        ' The settings start empty, not with those of the project loaded before.
+        Startup.Project = New TBG.CProject
+        Me.chkGUIController.Checked = False
+        Me.chkDosStyle.Checked = False
+        Me.txtNPCDescription.Clear()
+        Me.lblStartingRoom.Text = "No starting room found!"
         Startup.ProjectVersion = "V1.0"
         Me.txtVersion.Text = Startup.ProjectVersion
         Me.txtStory.Clear()
@@ -234,6 +243,9 @@ Public Class frmEditor
 
         Startup.Log("Loading project " & Me.lstProjects.SelectedItem, False)
         myFileManager.LoadFile(Me.lstProjects.SelectedItem & ".information", "Projects\" & Me.lstProjects.SelectedItem)
+        ' Settings whose keys the file lacks start empty, not with the previous project's values.
+        Startup.Project = New TBG.CProject
+        Startup.Runtime.bDosMode = False
 
         'Now load in our data. 
         For Each str In myFileManager.FoundFiles
@@ -259,8 +271,7 @@ Public Class frmEditor
         Me.txtAuthor.Text = Startup.AuthorName
         Me.txtVersion.Text = Startup.ProjectVersion
 
-        ' A key missing from the file leaves whatever the previous project put in Startup. Only
-        ' this message gets a default.
+        ' Of the settings missing from the file, only this message gets a default.
         If Startup.Project.Messages.InvalidDirection = "" Then Startup.Project.Messages.InvalidDirection = "Invalid Direction!"
         ' Assigning these boxes raises their TextChanged and CheckedChanged handlers, which write
         ' the same values back into Startup.
@@ -492,14 +503,14 @@ Public Class frmEditor
             Startup.Log("Created Directory: " & Startup.InstallDirectory & "\Published", False)
         End If
         'Now create the directory into the published directory that will hold all this games information. 
-        strPublishPath = Startup.InstallDirectory & "Published\" & Startup.ProjectName & Date.Now.Year() & Date.Now.Month() & Date.Now.Day() & "-" & Date.Now.Hour() & Date.Now.Minute() & Date.Now.Second()
+        strPublishPath = Startup.InstallDirectory & "Published\" & Startup.ProjectName & Format(Date.Now, "yyyyMMdd-HHmmss")
 
         'Create the directory like the above name
         System.IO.Directory.CreateDirectory(strPublishPath)
 
-        ' The new folder's name joins the project name with the date and time parts, none zero
-        ' padded; 1:02:03 gives "-123". It must be new each time because File.Copy below does not
-        ' overwrite.
+        ' The new folder's name joins the project name with the date and time, each part zero
+        ' padded, so 1:02:03 gives "-010203". It must be new each time because File.Copy below does
+        ' not overwrite.
         Startup.Log("Directory Created: \Published", False)
 
         'We have created our runtime's location. Now copy all needed files into it. 

@@ -62,7 +62,7 @@ Public Class frmMonsterEditor
         Monster.Information.Death_Message = " dies."
         Monster.Information.Gender = CMonster.e_Gender.Animal
         If comRaces.Items.Count >= 1 Then
-            Monster.Information.Race = CStr(comRaces.SelectedIndex = 0)
+            Monster.Information.Race = comRaces.Text
         End If
         Monster.Stats.HPMAX = 8
         Monster.Stats.HP = 8
@@ -179,11 +179,15 @@ Public Class frmMonsterEditor
             Exit Sub
         End If
 
+        If Not IsNumeric(txtExp.Text) Then
+            MessageBox.Show("Please enter the experience the monster gives as a number.", "Failed to save", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+
         Monster.Information.Description = txtDescription.Text
         Monster.Information.Gender = comGenders.SelectedIndex
         Monster.Information.Race = comRaces.Text
         Monster.Information.Name = txtName.Text
-        ' CLng needs numeric text in txtExp.
         Monster.Stats.Experiance = CLng(txtExp.Text)
 
 

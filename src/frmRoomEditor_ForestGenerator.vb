@@ -239,7 +239,8 @@ Public Class frmRoomEditor_ForestGenerator
 
         End If
 
-        Dim rnd As New Random
+        ' One generator serves every room; new time-seeded ones would repeat the same choice.
+        Static rnd As New Random
 
         ' The upper bound is exclusive, so the index runs from 0 to 23 over the 24 entries.
         Return AL(rnd.Next(0, AL.Count))
@@ -254,7 +255,8 @@ Public Class frmRoomEditor_ForestGenerator
         AL.Add("to your left")
         AL.Add("to your right")
 
-        Dim rnd As New Random
+        ' One generator serves every room; new time-seeded ones would repeat the same choice.
+        Static rnd As New Random
 
         Return AL(rnd.Next(0, AL.Count))
 

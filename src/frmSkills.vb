@@ -33,15 +33,15 @@ Public Class frmSkills
         For Each Directories In fManager.FoundFolders
             Me.comCategories.Items.Add(Directories)
         Next
-        ' Select the first category if any, then create a new skill object
+        ' Create a new skill object, then select the first category if any. Both the selection and
+        ' the evade message below write into Startup.Skill through their change events.
+        Startup.Skill = New CSkills
         If Me.comCategories.Items.Count >= 1 Then
             ' This fires comCategories_SelectedIndexChanged, which fills lstSkills for the first
             ' category.
             Me.comCategories.SelectedIndex = 0
         End If
 
-        ' Must come before the next line, whose change event writes into Startup.Skill.
-        Startup.Skill = New CSkills
         ' The DropDownList starts with no selection; setting index 0 makes "Missed." the default
         ' stored evade message.
         Me.comEvadeMessage.SelectedIndex = 0

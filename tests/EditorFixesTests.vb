@@ -19,7 +19,7 @@ Public Class EditorFixesTests
     <Fact>
     Public Sub SkillDesignerSavesIntoTheCategoryShownAndLoadsItsRates()
         Dim Dir As String = MakeProject()
-        Write(Dir & "Skills/Magic/Ice", "Name=Ice", "SuccessRate=65", "DamageRate=7")
+        Write(Dir & "Skills/Magic/Ice", "Name=Ice", "SuccessRate=65", "DamageRate=7", "EvadeMessage=2")
         Dim Designer As New frmSkills
         Designer.Show()
         Designer.txtSkillName.Text = "Fire"
@@ -29,6 +29,10 @@ Public Class EditorFixesTests
         Assert.Contains("Fire", Designer.lstSkills.Items.Cast(Of String))
         Designer.lstSkills.SelectedItem = "Ice"
         Designer.MenuItem3.PerformClick()
+        ' New gives the new skill the evade message that the combo shows.
+        Designer.MenuItem2.PerformClick()
+        Assert.Equal(0, Designer.comEvadeMessage.SelectedIndex)
+        Assert.Equal(0, CInt(Startup.Skill.EvadeMessage))
         Designer.lstSkills.SelectedItem = "Fire"
         Designer.MenuItem3.PerformClick()
         Assert.Equal("80", Designer.txtSuccess.Text)
@@ -104,6 +108,12 @@ Public Class EditorFixesTests
         Editor.MenuItem2.PerformClick()
         Assert.Equal("MonsterName", Editor.txtName.Text)
         Assert.Equal(6, Editor.Monster.Stats.MP)
+        ' Experience that is no number is refused with a message, and nothing is saved.
+        Editor.txtName.Text = "Wolf"
+        Editor.comRaces.SelectedItem = "Beasts"
+        Editor.txtExp.Text = ""
+        Answering(Sub() Editor.MenuItem4.PerformClick(), "OK")
+        Assert.False(File.Exists(Dir & "Monsters/Beasts/Wolf"))
         Editor.Hide()
     End Sub
 End Class

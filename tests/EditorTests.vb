@@ -5,14 +5,29 @@ Public Class EditorTests
         MakeProject()
         Dim Editor As New frmEditor
         Editor.Show()
+        Editor.lstProjects.SelectedItem = "Demo"
+        Answering(Sub() Editor.mnuProjectLoad.PerformClick(), "OK")
+        Assert.True(Editor.chkGUIController.Checked)
         Answering(Sub() Editor.mnuProjectNew.PerformClick(), "Quest", "Tester")
         ' A DOS-style test run starts only where the Players folder already exists.
         Assert.True(Directory.Exists(Startup.InstallDirectory & "Projects/Quest/Players"))
-        Startup.Project.Messages.InvalidDirection = ""
+        ' The new project starts without the settings of the one loaded before it.
+        Assert.Null(Startup.Project.StartingRoom)
+        Assert.Equal("No starting room found!", Editor.lblStartingRoom.Text)
+        Assert.False(Editor.chkGUIController.Checked)
+        ' The name of an existing project is refused, and its file is kept.
+        Answering(Sub() Editor.mnuProjectNew.PerformClick(), "Quest", "OK")
+        Assert.Contains("AuthorName=Tester", File.ReadAllText(Startup.InstallDirectory & "Projects/Quest/Quest.information"))
+        Assert.Equal(1, Editor.lstProjects.Items.Cast(Of String).Count(Function(Name) Name = "Quest"))
         Write(Startup.InstallDirectory & "Projects/Quest/Quest.story", "Chapter one", "Chapter two")
         Write(Startup.InstallDirectory & "Projects/Quest/Quest.credits", "By Tester")
+        Editor.lstProjects.SelectedItem = "Demo"
+        Answering(Sub() Editor.mnuProjectLoad.PerformClick(), "OK")
         Editor.lstProjects.SelectedItem = "Quest"
         Answering(Sub() Editor.mnuProjectLoad.PerformClick(), "OK")
+        ' The keys that Quest's file lacks do not keep Demo's values.
+        Assert.Equal("No starting room found!", Editor.lblStartingRoom.Text)
+        Assert.False(Editor.chkGUIController.Checked)
         Assert.Equal("Invalid Direction", Editor.txtInvalidDirection.Text)
         Assert.Equal("Chapter one", Editor.txtStory.Lines(0))
         Assert.Equal("Chapter two", Editor.txtStory.Lines(1))
@@ -146,6 +161,11 @@ Public Class EditorTests
         Editor.btnNew.PerformClick()
         Editor.btnLoad.PerformClick()
         Assert.Equal("Welcome", Editor.txtDialogName.Text)
+        ' Any NPC object holds the steps of its own dialog.
+        File.AppendAllText(Dir & "Dialogs/Greetings/Welcome", "Command=Give" & vbLf)
+        Dim Ann As New CNPC
+        Ann.Load("Ann", "People")
+        Assert.Equal({"Give"}, Ann.Information.Dialog.Executed_Command.Cast(Of String).ToArray)
         Assert.Equal("Good day, %player%!", Editor.txtDialog.Text)
         Assert.True(Editor.chkInitialDialog.Checked)
         Editor.Hide()

@@ -76,10 +76,16 @@ Public Class GameStartTests
     <Fact>
     Public Sub CustomPlayerRestoresTheLastCustomCharacter()
         Dim Dir As String = MakeProject()
-        File.WriteAllLines(Dir & "custom.player", {"Name=Zed", "Gold=50"})
+        Write(Dir & "Worlds/Cave/Den", "Roomname=Den")
+        Write(Dir & "Worlds/Cave/Pit", "Roomname=Pit")
+        ' The file keeps the order that Load Player writes: the room before its world.
+        File.WriteAllLines(Dir & "custom.player", {"Name=Zed", "Room=Den", "World=Cave", "Defense=7", "Gold=50"})
         Dim Window As New frmCustomPlayer
         Window.Show()
         Assert.Equal("Zed", Window.txtName.Text)
-        Window.Hide()
+        Assert.Equal({"Cave", "Den"}, {Window.comWorlds.Text, Window.comRooms.Text})
+        Window.btnLoad.PerformClick()
+        Assert.Equal(7, Startup.Player.PlayerInformation.Stats.Defense)
+        Startup.Runtime.FormAccess.Dispose()
     End Sub
 End Class

@@ -66,6 +66,8 @@ Public Class RuntimeTests
         MakeProject()
         Dim Window As frmRuntime = StartRuntime()
         Assert.Contains("Bob says: Hello traveller!", Run(Window, "hi Bob"))
+        ' A start of the name just before it does not hide the name.
+        Assert.Contains("Bob says: Hello traveller!", Run(Window, "hi bbob"))
         Window.txtConsole.Clear()
         Window.btnTalk.PerformClick()
         Assert.Contains("Bob says: Hello traveller!", Window.txtConsole.Text)

@@ -63,7 +63,7 @@ Module TestGame
     ''' <summary>
     ''' Runs Action while answering each dialog that it opens as a person would, one reply a dialog
     ''' in turn: an input box gets the reply typed and OK, a message box the button that the reply
-    ''' names, or Yes when it is empty.
+    ''' names, or Yes when it is empty. An error that escapes a handler fails the test.
     ''' </summary>
     Public Sub Answering(ByVal Action As Action, ByVal ParamArray Replies() As String)
         Dim Before As New ArrayList(Application.OpenForms)
@@ -90,9 +90,14 @@ Module TestGame
                                        Exit For
                                    Next
                                End Sub
+        Dim Errors As New ArrayList
+        Dim Escaped As New ThreadExceptionEventHandler(Sub(Sender, E) Errors.Add(E.Exception))
+        AddHandler Application.ThreadException, Escaped
         Clock.Start()
         Action()
         Clock.Dispose()
+        RemoveHandler Application.ThreadException, Escaped
+        Assert.Empty(Errors)
         Assert.Equal(Replies.Length, Answered.Count)
     End Sub
 

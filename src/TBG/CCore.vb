@@ -7,7 +7,7 @@ Public Class CCore
 
     Public Sub shutdown()
         Dim Message As MsgBoxResult
-        Dim Project As New CProject
+        Dim Project As CProject = startup.Project
         If startup.ProjectName = "" Then
             End
         End If

@@ -103,6 +103,7 @@ Public Class CPlayer
         ' Every line is tested against every key, and lines with unknown keys are ignored. A key
         ' that appears twice keeps its last value. Each Substring length equals the length of its
         ' key prefix.
+        Try
         Do Until EOF(1)
             strLoad = LineInput(1)
 
@@ -121,7 +122,8 @@ Public Class CPlayer
                 PlayerInformation.RoomName = strLoad.Substring(9)
             End If
             If strLoad.StartsWith("Health=") Then
-                ' A non-numeric value makes CLng throw, and reading stops at that line.
+                ' A non-numeric value makes CLng throw, and reading stops at that line; the file is
+                ' closed all the same.
                 PlayerInformation.Stats.Health = CLng(strLoad.Substring(7))
             End If
             If strLoad.StartsWith("HealthMAX=") Then
@@ -168,7 +170,9 @@ Public Class CPlayer
             End If
         Loop
 
-        FileClose(1)
+        Finally
+            FileClose(1)
+        End Try
     End Sub
 
 

@@ -23,9 +23,9 @@ Partial Class frmEditor
     Friend WithEvents mnuProjects As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDocumentation As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem10 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem11 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuAbout As System.Windows.Forms.MenuItem
     Friend WithEvents lstProjects As System.Windows.Forms.ListBox
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents mnuProjectNew As System.Windows.Forms.MenuItem
@@ -58,7 +58,7 @@ Partial Class frmEditor
     Friend WithEvents chkGUIController As System.Windows.Forms.CheckBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents txtNPCDescription As System.Windows.Forms.RichTextBox
-    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSkillDesigner As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
@@ -85,11 +85,11 @@ Partial Class frmEditor
         Me.mnuItemEditor = New System.Windows.Forms.MenuItem
         Me.mnuNPCEditor = New System.Windows.Forms.MenuItem
         Me.mnuMonsterEditor = New System.Windows.Forms.MenuItem
-        Me.MenuItem1 = New System.Windows.Forms.MenuItem
+        Me.mnuSkillDesigner = New System.Windows.Forms.MenuItem
         Me.mnuHelp = New System.Windows.Forms.MenuItem
-        Me.MenuItem9 = New System.Windows.Forms.MenuItem
+        Me.mnuDocumentation = New System.Windows.Forms.MenuItem
         Me.MenuItem10 = New System.Windows.Forms.MenuItem
-        Me.MenuItem11 = New System.Windows.Forms.MenuItem
+        Me.mnuAbout = New System.Windows.Forms.MenuItem
         Me.MenuItem3 = New System.Windows.Forms.MenuItem
         Me.MenuItem5 = New System.Windows.Forms.MenuItem
         Me.MenuItem6 = New System.Windows.Forms.MenuItem
@@ -222,7 +222,7 @@ Partial Class frmEditor
         'mnuEditors
         '
         Me.mnuEditors.Index = 1
-        Me.mnuEditors.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuRoomEditor, Me.mnuItemEditor, Me.mnuNPCEditor, Me.mnuMonsterEditor, Me.MenuItem1})
+        Me.mnuEditors.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuRoomEditor, Me.mnuItemEditor, Me.mnuNPCEditor, Me.mnuMonsterEditor, Me.mnuSkillDesigner})
         Me.mnuEditors.Text = "Editors"
         Me.mnuEditors.Visible = False
         '
@@ -248,31 +248,31 @@ Partial Class frmEditor
         Me.mnuMonsterEditor.Index = 3
         Me.mnuMonsterEditor.Text = "Monster Editor"
         '
-        'MenuItem1
+        'mnuSkillDesigner
         '
-        Me.MenuItem1.Index = 4
-        Me.MenuItem1.Text = "Skill Designer"
+        Me.mnuSkillDesigner.Index = 4
+        Me.mnuSkillDesigner.Text = "Skill Designer"
         '
         'mnuHelp
         '
         Me.mnuHelp.Index = 2
-        Me.mnuHelp.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem9, Me.MenuItem10, Me.MenuItem11})
+        Me.mnuHelp.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuDocumentation, Me.MenuItem10, Me.mnuAbout})
         Me.mnuHelp.Text = "Help"
         '
-        'MenuItem9
+        'mnuDocumentation
         '
-        Me.MenuItem9.Index = 0
-        Me.MenuItem9.Text = "Documentation"
+        Me.mnuDocumentation.Index = 0
+        Me.mnuDocumentation.Text = "Documentation"
         '
         'MenuItem10
         '
         Me.MenuItem10.Index = 1
         Me.MenuItem10.Text = "-"
         '
-        'MenuItem11
+        'mnuAbout
         '
-        Me.MenuItem11.Index = 2
-        Me.MenuItem11.Text = "About"
+        Me.mnuAbout.Index = 2
+        Me.mnuAbout.Text = "About"
         '
         'MenuItem3
         '

@@ -399,11 +399,11 @@ Public Class frmEditor
         Me.Show()
     End Sub
 
-    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
+    Private Sub mnuDocumentation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDocumentation.Click
         Windows.Forms.MessageBox.Show("Documentation is currently not being shipped with the engine. Please refer to the website for instructions on how to use the engine or the available demo 'Kingdom of adriana'", "Documentation.", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
+    Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
         Windows.Forms.MessageBox.Show("Text Base Gaming Engine." & vbCr & "Version 1.3Pre-Alpha" & vbCr & "Created by VelroRa" & vbCr & vbCr & "The TBG Engine is a work in progress development environment that helps simplify the development of text based games. The goal of the TBG engine is to allow developers to create their own complete text based game without ever needing to write a single line of code! The TBG engine is a free game engine and you can distribute your projects for free  without hafting to pay any sort of fee. Any project that is developed with the TBG engine will need to be distributed with the .NET framework Version 1.1.", "About TBG Engine", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
@@ -701,7 +701,7 @@ Public Class frmEditor
         Me.Show()
     End Sub
 
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+    Private Sub mnuSkillDesigner_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSkillDesigner.Click
         'Load the skill Designer
         Dim X As New frmSkills
         Startup.Log("Loading Skill Designer.", False)

@@ -52,12 +52,12 @@ Partial Class frmMonsterEditor
     Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
     Private components As System.ComponentModel.IContainer
     Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuNew As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSaveMonster As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuLoadMonster As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCloseEditor As System.Windows.Forms.MenuItem
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents chkFleeable As System.Windows.Forms.CheckBox
     Friend WithEvents comCategories As System.Windows.Forms.ComboBox
@@ -159,12 +159,12 @@ Partial Class frmMonsterEditor
         Me.GroupBox15 = New System.Windows.Forms.GroupBox
         Me.MainMenu1 = New System.Windows.Forms.MainMenu
         Me.MenuItem1 = New System.Windows.Forms.MenuItem
-        Me.MenuItem2 = New System.Windows.Forms.MenuItem
+        Me.mnuNew = New System.Windows.Forms.MenuItem
         Me.MenuItem3 = New System.Windows.Forms.MenuItem
-        Me.MenuItem4 = New System.Windows.Forms.MenuItem
-        Me.MenuItem5 = New System.Windows.Forms.MenuItem
+        Me.mnuSaveMonster = New System.Windows.Forms.MenuItem
+        Me.mnuLoadMonster = New System.Windows.Forms.MenuItem
         Me.MenuItem6 = New System.Windows.Forms.MenuItem
-        Me.MenuItem7 = New System.Windows.Forms.MenuItem
+        Me.mnuCloseEditor = New System.Windows.Forms.MenuItem
         Me.Label10 = New System.Windows.Forms.Label
         Me.txtExp = New System.Windows.Forms.RichTextBox
         Me.lblExp = New System.Windows.Forms.Label
@@ -869,38 +869,38 @@ Partial Class frmMonsterEditor
         'MenuItem1
         '
         Me.MenuItem1.Index = 0
-        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem2, Me.MenuItem3, Me.MenuItem4, Me.MenuItem5, Me.MenuItem6, Me.MenuItem7})
+        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuNew, Me.MenuItem3, Me.mnuSaveMonster, Me.mnuLoadMonster, Me.MenuItem6, Me.mnuCloseEditor})
         Me.MenuItem1.Text = "File"
         '
-        'MenuItem2
+        'mnuNew
         '
-        Me.MenuItem2.Index = 0
-        Me.MenuItem2.Text = "New"
+        Me.mnuNew.Index = 0
+        Me.mnuNew.Text = "New"
         '
         'MenuItem3
         '
         Me.MenuItem3.Index = 1
         Me.MenuItem3.Text = "-"
         '
-        'MenuItem4
+        'mnuSaveMonster
         '
-        Me.MenuItem4.Index = 2
-        Me.MenuItem4.Text = "Save Monster"
+        Me.mnuSaveMonster.Index = 2
+        Me.mnuSaveMonster.Text = "Save Monster"
         '
-        'MenuItem5
+        'mnuLoadMonster
         '
-        Me.MenuItem5.Index = 3
-        Me.MenuItem5.Text = "Load Monster"
+        Me.mnuLoadMonster.Index = 3
+        Me.mnuLoadMonster.Text = "Load Monster"
         '
         'MenuItem6
         '
         Me.MenuItem6.Index = 4
         Me.MenuItem6.Text = "-"
         '
-        'MenuItem7
+        'mnuCloseEditor
         '
-        Me.MenuItem7.Index = 5
-        Me.MenuItem7.Text = "Close Editor"
+        Me.mnuCloseEditor.Index = 5
+        Me.mnuCloseEditor.Text = "Close Editor"
         '
         'Label10
         '

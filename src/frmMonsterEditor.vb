@@ -52,8 +52,8 @@ Public Class frmMonsterEditor
     ''' editor opens.
     ''' </summary>
     Private Sub NewMonster()
-        ' Index 2 is "Animal", matching the default gender given to the new monster below.
-        comGenders.SelectedIndex = 2
+        ' The combo lists the genders in e_Gender's order, so this shows the new monster's Animal.
+        comGenders.SelectedIndex = CMonster.e_Gender.Animal
 
         Monster = New CMonster()
 
@@ -97,7 +97,7 @@ Public Class frmMonsterEditor
         ' The implicit conversion rounds a decimal entry to an Integer, for example 2.5 becomes 2.
         hp = entered
         ' Zero is rejected and leaves the stat as it was. Negative values are accepted.
-        If CDbl(hp.ToString()) = 0 Or hp.ToString() = "" Then Exit Sub
+        If hp = 0 Then Exit Sub
 
         Monster.Stats.HPMAX = hp
         ' HP is set equal to its maximum, so the monster starts at full health.
@@ -110,7 +110,7 @@ Public Class frmMonsterEditor
         Dim entered As String = InputBox("Enter the amount the Monster will have.", "Monster Stats Adjust", Monster.Stats.MPMAX)
         If Not IsNumeric(entered) Then Exit Sub
         mp = entered
-        If CDbl(mp.ToString()) = 0 Or mp.ToString() = "" Then Exit Sub
+        If mp = 0 Then Exit Sub
 
         ' MP is set equal to its maximum, so the monster starts at full mana.
         Monster.Stats.MPMAX = mp
@@ -123,7 +123,7 @@ Public Class frmMonsterEditor
         Dim entered As String = InputBox("Enter the amount the Monster will have.", "Monster Stats Adjust", Monster.Stats.Agility)
         If Not IsNumeric(entered) Then Exit Sub
         ag = entered
-        If CDbl(ag.ToString()) = 0 Or ag.ToString() = "" Then Exit Sub
+        If ag = 0 Then Exit Sub
 
         Monster.Stats.Agility = ag
         lnkAgility.Text = ag
@@ -134,7 +134,7 @@ Public Class frmMonsterEditor
         Dim entered As String = InputBox("Enter the amount the Monster will have.", "Monster Stats Adjust", Monster.Stats.Power)
         If Not IsNumeric(entered) Then Exit Sub
         pw = entered
-        If CDbl(pw.ToString()) = 0 Or pw.ToString() = "" Then Exit Sub
+        If pw = 0 Then Exit Sub
 
         Monster.Stats.Power = pw
         lnkPower.Text = pw
@@ -145,7 +145,7 @@ Public Class frmMonsterEditor
         Dim entered As String = InputBox("Enter the amount the Monster will have.", "Monster Stats Adjust", Monster.Stats.Strength)
         If Not IsNumeric(entered) Then Exit Sub
         st = entered
-        If CDbl(st.ToString()) = 0 Or st.ToString() = "" Then Exit Sub
+        If st = 0 Then Exit Sub
 
         Monster.Stats.Strength = st
         lnkStrength.Text = st
@@ -156,18 +156,18 @@ Public Class frmMonsterEditor
         Dim entered As String = InputBox("Enter the amount the Monster will have.", "Monster Stats Adjust", Monster.Stats.Defense)
         If Not IsNumeric(entered) Then Exit Sub
         df = entered
-        If CDbl(df.ToString()) = 0 Or df.ToString() = "" Then Exit Sub
+        If df = 0 Then Exit Sub
 
         Monster.Stats.Defense = df
         lnkDefense.Text = df
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFleeable.CheckedChanged
+    Private Sub chkFleeable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFleeable.CheckedChanged
 
         Monster.Fleeable = chkFleeable.Checked
     End Sub
 
-    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+    Private Sub mnuSaveMonster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveMonster.Click
         ' The designer's placeholder text counts as no name.
         If txtName.Text = "MonsterName" Then
             MessageBox.Show("Please enter a valid Monster Name", "Invalid Monster Name", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -202,7 +202,7 @@ Public Class frmMonsterEditor
         Monster.Information.Death_Message = txtDeathMessage.Text
     End Sub
 
-    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
+    Private Sub mnuLoadMonster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadMonster.Click
 
         ' When nothing is selected, SelectedItem is Nothing, and VB compares Nothing equal to "",
         ' so this also covers no selection.
@@ -237,16 +237,16 @@ Public Class frmMonsterEditor
     Private Sub comExistingRaces_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comExistingRaces.SelectedIndexChanged
         lstMonsters.Items.Clear()
         Dim raceGet As New TBG.Utility.CFileManager()
-        Dim imageNames As String
+        Dim monsterName As String
 
         ' A race with no folder leaves the list empty, because it was already cleared.
         If Not IO.Directory.Exists(InstallDirectory & "Projects\" & ProjectName & "\Monsters\" & comExistingRaces.Text) Then Exit Sub
         raceGet.FindFiles("Projects\" & ProjectName & "\Monsters\" & comExistingRaces.Text, "*.*")
 
-        For Each imageNames In raceGet.FoundFiles
+        For Each monsterName In raceGet.FoundFiles
             ' Files ending in "_Description" are skipped, so only the monster entries themselves
             ' are listed.
-            If Not imageNames.EndsWith("_Description") Then lstMonsters.Items.Add(imageNames)
+            If Not monsterName.EndsWith("_Description") Then lstMonsters.Items.Add(monsterName)
         Next
     End Sub
 
@@ -270,54 +270,54 @@ Public Class frmMonsterEditor
 
         ' A separate instance is used for the preview, so browsing never changes the monster being
         ' edited.
-        Dim NewMonster As New CMonster
+        Dim Preview As New CMonster
 
-        NewMonster.Load(CStr(lstMonsters.SelectedItem), comExistingRaces.Text, True)
-        lblName.Text = "Name: " & NewMonster.Information.Name
-        lblGender.Text = "Gender: " & NewMonster.Information.Gender
-        lblpHP.Text = "HP: " & NewMonster.Stats.HPMAX
-        lblpMP.Text = "MP: " & NewMonster.Stats.MPMAX
-        lblpAgility.Text = "Agility: " & NewMonster.Stats.Agility
-        lblpDefense.Text = "Defense: " & NewMonster.Stats.Defense
-        lblpStrength.Text = "Strength: " & NewMonster.Stats.Strength
-        lblpPower.Text = "Power: " & NewMonster.Stats.Power
-        txtpAttackMEssage.Text = NewMonster.Information.Attack_Message
-        txtpDeathMessage.Text = NewMonster.Information.Death_Message
-        txtpDescription.Text = NewMonster.Information.Description
-        lblExp.Text = "Experiance: " & NewMonster.Stats.Experiance
-        NewMonster = Nothing
+        Preview.Load(CStr(lstMonsters.SelectedItem), comExistingRaces.Text, True)
+        lblName.Text = "Name: " & Preview.Information.Name
+        lblGender.Text = "Gender: " & Preview.Information.Gender
+        lblpHP.Text = "HP: " & Preview.Stats.HPMAX
+        lblpMP.Text = "MP: " & Preview.Stats.MPMAX
+        lblpAgility.Text = "Agility: " & Preview.Stats.Agility
+        lblpDefense.Text = "Defense: " & Preview.Stats.Defense
+        lblpStrength.Text = "Strength: " & Preview.Stats.Strength
+        lblpPower.Text = "Power: " & Preview.Stats.Power
+        txtpAttackMEssage.Text = Preview.Information.Attack_Message
+        txtpDeathMessage.Text = Preview.Information.Death_Message
+        txtpDescription.Text = Preview.Information.Description
+        lblExp.Text = "Experiance: " & Preview.Stats.Experiance
+        Preview = Nothing
 
 
     End Sub
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSkillEditor.Click
-        Dim NewSkill As New frmSkills
+    Private Sub btnSkillEditor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSkillEditor.Click
+        Dim SkillDesigner As New frmSkills
 
-        NewSkill.Show()
+        SkillDesigner.Show()
         Me.Hide()
         ' Pumping messages here keeps this handler from returning until the skill designer is
         ' closed or hidden, while the hidden editor stays responsive; it is shown again
         ' afterwards.
-        While NewSkill.Visible
+        While SkillDesigner.Visible
             Application.DoEvents()
         End While
         Me.Show()
     End Sub
 
-    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+    Private Sub mnuNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNew.Click
         NewMonster()
     End Sub
 
     Private Sub comCategories_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comCategories.SelectedIndexChanged
-        Dim raceGet As New TBG.Utility.CFileManager()
+        Dim filemanager As New TBG.Utility.CFileManager()
         lstSkills.Items.Clear()
-        Dim imageNames As String
-        raceGet.FindFiles("Projects\" & ProjectName & "\Skills\" & comCategories.Text, "*.*")
+        Dim skillName As String
+        filemanager.FindFiles("Projects\" & ProjectName & "\Skills\" & comCategories.Text, "*.*")
 
-        For Each imageNames In raceGet.FoundFiles
+        For Each skillName In filemanager.FoundFiles
             ' Files ending in "_Description" are skipped, so only skill entries are listed.
-            If Not imageNames.EndsWith("_Description") Then lstSkills.Items.Add(imageNames)
+            If Not skillName.EndsWith("_Description") Then lstSkills.Items.Add(skillName)
         Next
 
     End Sub
@@ -368,7 +368,7 @@ Public Class frmMonsterEditor
         If comExistingRaces.Items.Count = 0 Then lstMonsters.Items.Clear()
     End Sub
 
-    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
+    Private Sub mnuCloseEditor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCloseEditor.Click
         ' frmEditor waits while this editor is visible.
         Me.Hide()
     End Sub

@@ -72,7 +72,7 @@ Public Class EditorFixesTests
         Assert.False(Directory.Exists(Dir & "Monsters/Beasts"))
         Assert.Equal(0, Editor.comRaces.Items.Count)
         Assert.Equal(0, Editor.comExistingRaces.Items.Count)
-        Editor.MenuItem7.PerformClick()
+        Editor.mnuCloseEditor.PerformClick()
         Assert.False(Editor.Visible)
     End Sub
 
@@ -99,20 +99,20 @@ Public Class EditorFixesTests
         Assert.Equal({"Melee"}, Editor.Monster.Skills.Category.Cast(Of String).ToArray)
 
         Editor.lstMonsters.SelectedItem = "Rat"
-        Editor.MenuItem5.PerformClick()
+        Editor.mnuLoadMonster.PerformClick()
         Editor.lstMonsters.SelectedItem = "Bat"
-        Editor.MenuItem5.PerformClick()
+        Editor.mnuLoadMonster.PerformClick()
         Assert.Equal(0, Editor.lstMonsterSkills.Items.Count)
         Assert.Equal(0, Editor.Monster.Skills.Skill.Count)
         Assert.Equal("A bat." & vbCrLf, Editor.Monster.Information.Description)
-        Editor.MenuItem2.PerformClick()
+        Editor.mnuNew.PerformClick()
         Assert.Equal("MonsterName", Editor.txtName.Text)
         Assert.Equal(6, Editor.Monster.Stats.MP)
         ' Experience that is no number is refused with a message, and nothing is saved.
         Editor.txtName.Text = "Wolf"
         Editor.comRaces.SelectedItem = "Beasts"
         Editor.txtExp.Text = ""
-        Answering(Sub() Editor.MenuItem4.PerformClick(), "OK")
+        Answering(Sub() Editor.mnuSaveMonster.PerformClick(), "OK")
         Assert.False(File.Exists(Dir & "Monsters/Beasts/Wolf"))
         Editor.Hide()
     End Sub

@@ -41,14 +41,14 @@ Partial Class frmSkills
     Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
     Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents Button4 As System.Windows.Forms.Button
-    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents btnDeleteCategory As System.Windows.Forms.Button
     Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
-    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents btnNewCategory As System.Windows.Forms.Button
     Friend WithEvents txtDescription As System.Windows.Forms.RichTextBox
     Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
     Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuNew As System.Windows.Forms.MenuItem
     Friend WithEvents comCategories As System.Windows.Forms.ComboBox
     Friend WithEvents txtDamage As System.Windows.Forms.DomainUpDown
     Friend WithEvents comEvadeMessage As System.Windows.Forms.ComboBox
@@ -61,19 +61,19 @@ Partial Class frmSkills
     Friend WithEvents lstAttributes As System.Windows.Forms.CheckedListBox
     Friend WithEvents grpSkillEditor As System.Windows.Forms.GroupBox
     Friend WithEvents grpSkillList As System.Windows.Forms.GroupBox
-    Friend WithEvents MenuItem8 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDelete As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSave As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuLoad As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuClose As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.grpSkillList = New System.Windows.Forms.GroupBox()
         Me.GroupBox14 = New System.Windows.Forms.GroupBox()
         Me.comCategories = New System.Windows.Forms.ComboBox()
-        Me.Button5 = New System.Windows.Forms.Button()
-        Me.Button6 = New System.Windows.Forms.Button()
+        Me.btnDeleteCategory = New System.Windows.Forms.Button()
+        Me.btnNewCategory = New System.Windows.Forms.Button()
         Me.lstSkills = New System.Windows.Forms.ListBox()
         Me.grpSkillEditor = New System.Windows.Forms.GroupBox()
         Me.GroupBox13 = New System.Windows.Forms.GroupBox()
@@ -112,14 +112,14 @@ Partial Class frmSkills
         Me.txtSkillName = New System.Windows.Forms.RichTextBox()
         Me.MainMenu1 = New System.Windows.Forms.MainMenu()
         Me.MenuItem1 = New System.Windows.Forms.MenuItem()
-        Me.MenuItem2 = New System.Windows.Forms.MenuItem()
+        Me.mnuNew = New System.Windows.Forms.MenuItem()
         Me.MenuItem7 = New System.Windows.Forms.MenuItem()
-        Me.MenuItem3 = New System.Windows.Forms.MenuItem()
-        Me.MenuItem4 = New System.Windows.Forms.MenuItem()
+        Me.mnuLoad = New System.Windows.Forms.MenuItem()
+        Me.mnuSave = New System.Windows.Forms.MenuItem()
         Me.MenuItem5 = New System.Windows.Forms.MenuItem()
-        Me.MenuItem8 = New System.Windows.Forms.MenuItem()
+        Me.mnuDelete = New System.Windows.Forms.MenuItem()
         Me.MenuItem9 = New System.Windows.Forms.MenuItem()
-        Me.MenuItem6 = New System.Windows.Forms.MenuItem()
+        Me.mnuClose = New System.Windows.Forms.MenuItem()
         Me.grpSkillList.SuspendLayout()
         Me.GroupBox14.SuspendLayout()
         Me.grpSkillEditor.SuspendLayout()
@@ -149,8 +149,8 @@ Partial Class frmSkills
         'GroupBox14
         '
         Me.GroupBox14.Controls.Add(Me.comCategories)
-        Me.GroupBox14.Controls.Add(Me.Button5)
-        Me.GroupBox14.Controls.Add(Me.Button6)
+        Me.GroupBox14.Controls.Add(Me.btnDeleteCategory)
+        Me.GroupBox14.Controls.Add(Me.btnNewCategory)
         Me.GroupBox14.Location = New System.Drawing.Point(8, 16)
         Me.GroupBox14.Name = "GroupBox14"
         Me.GroupBox14.Size = New System.Drawing.Size(200, 72)
@@ -166,23 +166,23 @@ Partial Class frmSkills
         Me.comCategories.Size = New System.Drawing.Size(184, 21)
         Me.comCategories.TabIndex = 0
         '
-        'Button5
+        'btnDeleteCategory
         '
-        Me.Button5.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button5.Location = New System.Drawing.Point(112, 40)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(80, 23)
-        Me.Button5.TabIndex = 4
-        Me.Button5.Text = "Delete"
+        Me.btnDeleteCategory.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnDeleteCategory.Location = New System.Drawing.Point(112, 40)
+        Me.btnDeleteCategory.Name = "btnDeleteCategory"
+        Me.btnDeleteCategory.Size = New System.Drawing.Size(80, 23)
+        Me.btnDeleteCategory.TabIndex = 4
+        Me.btnDeleteCategory.Text = "Delete"
         '
-        'Button6
+        'btnNewCategory
         '
-        Me.Button6.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button6.Location = New System.Drawing.Point(8, 40)
-        Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(80, 23)
-        Me.Button6.TabIndex = 3
-        Me.Button6.Text = "Create"
+        Me.btnNewCategory.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnNewCategory.Location = New System.Drawing.Point(8, 40)
+        Me.btnNewCategory.Name = "btnNewCategory"
+        Me.btnNewCategory.Size = New System.Drawing.Size(80, 23)
+        Me.btnNewCategory.TabIndex = 3
+        Me.btnNewCategory.Text = "Create"
         '
         'lstSkills
         '
@@ -539,48 +539,48 @@ Partial Class frmSkills
         'MenuItem1
         '
         Me.MenuItem1.Index = 0
-        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem2, Me.MenuItem7, Me.MenuItem3, Me.MenuItem4, Me.MenuItem5, Me.MenuItem8, Me.MenuItem9, Me.MenuItem6})
+        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuNew, Me.MenuItem7, Me.mnuLoad, Me.mnuSave, Me.MenuItem5, Me.mnuDelete, Me.MenuItem9, Me.mnuClose})
         Me.MenuItem1.Text = "File"
         '
-        'MenuItem2
+        'mnuNew
         '
-        Me.MenuItem2.Index = 0
-        Me.MenuItem2.Text = "New"
+        Me.mnuNew.Index = 0
+        Me.mnuNew.Text = "New"
         '
         'MenuItem7
         '
         Me.MenuItem7.Index = 1
         Me.MenuItem7.Text = "-"
         '
-        'MenuItem3
+        'mnuLoad
         '
-        Me.MenuItem3.Index = 2
-        Me.MenuItem3.Text = "Load"
+        Me.mnuLoad.Index = 2
+        Me.mnuLoad.Text = "Load"
         '
-        'MenuItem4
+        'mnuSave
         '
-        Me.MenuItem4.Index = 3
-        Me.MenuItem4.Text = "Save"
+        Me.mnuSave.Index = 3
+        Me.mnuSave.Text = "Save"
         '
         'MenuItem5
         '
         Me.MenuItem5.Index = 4
         Me.MenuItem5.Text = "-"
         '
-        'MenuItem8
+        'mnuDelete
         '
-        Me.MenuItem8.Index = 5
-        Me.MenuItem8.Text = "Delete"
+        Me.mnuDelete.Index = 5
+        Me.mnuDelete.Text = "Delete"
         '
         'MenuItem9
         '
         Me.MenuItem9.Index = 6
         Me.MenuItem9.Text = "-"
         '
-        'MenuItem6
+        'mnuClose
         '
-        Me.MenuItem6.Index = 7
-        Me.MenuItem6.Text = "Close"
+        Me.mnuClose.Index = 7
+        Me.mnuClose.Text = "Close"
         '
         'frmSkills
         '

@@ -44,28 +44,28 @@ Public Class frmSkills
 
         ' The DropDownList starts with no selection; setting index 0 makes "Missed." the default
         ' stored evade message.
-        Me.comEvadeMessage.SelectedIndex = 0
+        Me.comEvadeMessage.SelectedIndex = CSkills.E_EVADE_MESSAGE.Missed
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        Dim OpenDirectory As String
-        OpenDirectory = InputBox("Enter the name of the category you want to create.", "Create a Category")
+    Private Sub btnNewCategory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewCategory.Click
+        Dim NewCategory As String
+        NewCategory = InputBox("Enter the name of the category you want to create.", "Create a Category")
         ' InputBox returns "" on Cancel, so cancelling creates nothing.
-        If OpenDirectory = "" Or OpenDirectory = Nothing Then Exit Sub
+        If NewCategory = "" Or NewCategory = Nothing Then Exit Sub
         ' Only the list is checked for duplicates; CreateDirectory on an existing folder leaves it
         ' unchanged.
-        If Me.comCategories.Items.Contains(OpenDirectory) Then Exit Sub
-        System.IO.Directory.CreateDirectory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Skills\" & OpenDirectory)
-        Me.comCategories.Items.Add(OpenDirectory)
+        If Me.comCategories.Items.Contains(NewCategory) Then Exit Sub
+        System.IO.Directory.CreateDirectory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Skills\" & NewCategory)
+        Me.comCategories.Items.Add(NewCategory)
         ' Selecting the new category fires comCategories_SelectedIndexChanged, which clears
         ' lstSkills for the empty folder.
-        Me.comCategories.SelectedItem = OpenDirectory
+        Me.comCategories.SelectedItem = NewCategory
     End Sub
 
     ''' <summary>
     ''' Deletes the selected category's folder with every skill in it, once the user agrees.
     ''' </summary>
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub btnDeleteCategory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteCategory.Click
         Dim Category As String = Me.comCategories.Text
         If Category = "" Then
             MessageBox.Show("Select a category to delete first!", "Failed to delete", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -82,7 +82,7 @@ Public Class frmSkills
         If Me.comCategories.Items.Count >= 1 Then Me.comCategories.SelectedIndex = 0
     End Sub
 
-    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
+    Private Sub mnuClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuClose.Click
         ' frmEditor and the monster editor wait while this designer is visible.
         Me.Hide()
     End Sub
@@ -108,12 +108,12 @@ Public Class frmSkills
 
 #Region " Options "
 #Region " File "
-    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+    Private Sub mnuNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNew.Click
         ' The new object must exist before the boxes below are reset, because their CheckedChanged
         ' handlers write into Startup.Skill.
         Startup.Skill = New CSkills
         ' Fires comEvadeMessage_SelectedIndexChanged, so the combo shows the new skill's Missed.
-        Me.comEvadeMessage.SelectedIndex = 0
+        Me.comEvadeMessage.SelectedIndex = CSkills.E_EVADE_MESSAGE.Missed
         Me.txtSkillName.Text = Nothing
         Me.txtMPCost.Text = 0
         Me.txtExplanation.Text = " uses this skill!"
@@ -179,7 +179,7 @@ Public Class frmSkills
             Startup.Skill.Conditions.Add(Me.lstConditions.CheckedItems(FinishLoop))
         Next
     End Sub
-    Private Sub CheckedListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstAttributes.SelectedIndexChanged
+    Private Sub lstAttributes_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstAttributes.SelectedIndexChanged
         Startup.Skill.Attributes.Clear()
         Dim StartLoop As Integer = 0, FinishLoop As Integer
         For FinishLoop = StartLoop To Me.lstAttributes.CheckedItems.Count - 1
@@ -189,7 +189,7 @@ Public Class frmSkills
 #End Region
 
 #Region " File "
-    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+    Private Sub mnuSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSave.Click
         ' In VB, Nothing compares equal to "", so both tests match the same empty name.
         If Me.txtSkillName.Text = "" Or Me.txtSkillName.Text = Nothing Then
             MessageBox.Show("Please enter a skill name!", "Save Failed", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -211,7 +211,7 @@ Public Class frmSkills
         If Not Me.lstSkills.Items.Contains(Startup.Skill.Information.Name) Then Me.lstSkills.Items.Add(Startup.Skill.Information.Name)
     End Sub
 
-    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+    Private Sub mnuLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoad.Click
         ' With no selection, SelectedItem is Nothing, which equals "" in VB, so this also stops
         ' here.
         If Me.lstSkills.SelectedItem = "" Then
@@ -237,35 +237,35 @@ Public Class frmSkills
         Me.chkStrength.Checked = Startup.Skill.Status_Down.Strength
         Me.chkPower.Checked = Startup.Skill.Status_Down.Power
 
-        Dim StartLoot As Integer = 0, FinishLoot As Integer, FinishLoot2 As Integer, StartLoot2 As Integer
+        Dim StartLoop As Integer = 0, FinishLoop As Integer, FinishLoop2 As Integer, StartLoop2 As Integer
         Dim Exists As Boolean
 
         ' Every box is cleared first, then the loaded skill's are checked; conditions that match no
         ' list item are skipped.
-        For StartLoot2 = 0 To Me.lstConditions.Items.Count - 1
-            Me.lstConditions.SetItemChecked(StartLoot2, False)
+        For StartLoop2 = 0 To Me.lstConditions.Items.Count - 1
+            Me.lstConditions.SetItemChecked(StartLoop2, False)
         Next
-        For StartLoot2 = 0 To Me.lstAttributes.Items.Count - 1
-            Me.lstAttributes.SetItemChecked(StartLoot2, False)
+        For StartLoop2 = 0 To Me.lstAttributes.Items.Count - 1
+            Me.lstAttributes.SetItemChecked(StartLoop2, False)
         Next
-        For FinishLoot = StartLoot To Startup.Skill.Conditions.Count - 1
+        For FinishLoop = StartLoop To Startup.Skill.Conditions.Count - 1
             Exists = False
-            For StartLoot2 = 0 To Me.lstConditions.Items.Count - 1
-                If Me.lstConditions.Items(StartLoot2) = Startup.Skill.Conditions.Item(FinishLoot) Then
-                    Me.lstConditions.SetItemChecked(StartLoot2, True)
+            For StartLoop2 = 0 To Me.lstConditions.Items.Count - 1
+                If Me.lstConditions.Items(StartLoop2) = Startup.Skill.Conditions.Item(FinishLoop) Then
+                    Me.lstConditions.SetItemChecked(StartLoop2, True)
                     Exists = True
                 End If
             Next
         Next
 
-        Dim StartLoot3 As Integer = 0, FinishLoot3 As Integer, FinishLoot4 As Integer, StartLoot4 As Integer
+        Dim StartLoop3 As Integer = 0, FinishLoop3 As Integer, FinishLoop4 As Integer, StartLoop4 As Integer
         Dim Exists2 As Boolean
 
-        For FinishLoot3 = StartLoot3 To Startup.Skill.Attributes.Count - 1
+        For FinishLoop3 = StartLoop3 To Startup.Skill.Attributes.Count - 1
             Exists2 = False
-            For StartLoot4 = 0 To Me.lstAttributes.Items.Count - 1
-                If Me.lstAttributes.Items(StartLoot4) = Startup.Skill.Attributes.Item(FinishLoot3) Then
-                    Me.lstAttributes.SetItemChecked(StartLoot4, True)
+            For StartLoop4 = 0 To Me.lstAttributes.Items.Count - 1
+                If Me.lstAttributes.Items(StartLoop4) = Startup.Skill.Attributes.Item(FinishLoop3) Then
+                    Me.lstAttributes.SetItemChecked(StartLoop4, True)
                     Exists2 = True
                 End If
             Next
@@ -274,7 +274,7 @@ Public Class frmSkills
         Me.txtDescription.Text = Startup.Skill.Information.Description
     End Sub
 
-    Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
+    Private Sub mnuDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDelete.Click
         If Me.lstSkills.SelectedItem = Nothing Then
             MessageBox.Show("Select a skill to delete first!", "Failed to delete", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub

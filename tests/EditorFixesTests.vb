@@ -7,12 +7,12 @@ Public Class EditorFixesTests
         Dim Designer As New frmSkills
         Designer.Show()
         Assert.Equal("Magic", Designer.comCategories.Text)
-        Answering(Sub() Designer.Button5.PerformClick(), "No")
+        Answering(Sub() Designer.btnDeleteCategory.PerformClick(), "No")
         Assert.True(Directory.Exists(Dir & "Skills/Magic"))
-        Answering(Sub() Designer.Button5.PerformClick(), "Yes")
+        Answering(Sub() Designer.btnDeleteCategory.PerformClick(), "Yes")
         Assert.False(Directory.Exists(Dir & "Skills/Magic"))
         Assert.Equal(0, Designer.comCategories.Items.Count)
-        Designer.MenuItem6.PerformClick()
+        Designer.mnuClose.PerformClick()
         Assert.False(Designer.Visible)
     End Sub
 
@@ -25,16 +25,16 @@ Public Class EditorFixesTests
         Designer.txtSkillName.Text = "Fire"
         Designer.txtSuccess.Text = "80"
         Designer.txtDamage.Text = "12"
-        Designer.MenuItem4.PerformClick()
+        Designer.mnuSave.PerformClick()
         Assert.Contains("Fire", Designer.lstSkills.Items.Cast(Of String))
         Designer.lstSkills.SelectedItem = "Ice"
-        Designer.MenuItem3.PerformClick()
+        Designer.mnuLoad.PerformClick()
         ' New gives the new skill the evade message that the combo shows.
-        Designer.MenuItem2.PerformClick()
+        Designer.mnuNew.PerformClick()
         Assert.Equal(0, Designer.comEvadeMessage.SelectedIndex)
         Assert.Equal(0, CInt(Startup.Skill.EvadeMessage))
         Designer.lstSkills.SelectedItem = "Fire"
-        Designer.MenuItem3.PerformClick()
+        Designer.mnuLoad.PerformClick()
         Assert.Equal("80", Designer.txtSuccess.Text)
         Assert.Equal("12", Designer.txtDamage.Text)
         Designer.Hide()
@@ -49,11 +49,11 @@ Public Class EditorFixesTests
         Dim Designer As New frmSkills
         Designer.Show()
         Designer.lstSkills.SelectedItem = "Fire"
-        Designer.MenuItem3.PerformClick()
+        Designer.mnuLoad.PerformClick()
         Assert.Equal({"Poison"}, Designer.lstConditions.CheckedItems.Cast(Of String).ToArray)
         Assert.Equal("Burns" & vbCrLf & "hot" & vbCrLf, Startup.Skill.Information.Description)
         Designer.lstSkills.SelectedItem = "Heal"
-        Designer.MenuItem3.PerformClick()
+        Designer.mnuLoad.PerformClick()
         Assert.Equal(0, Designer.lstConditions.CheckedItems.Count)
         Assert.Equal(0, Designer.lstAttributes.CheckedItems.Count)
         Assert.Equal(0, Startup.Skill.Conditions.Count)

@@ -109,33 +109,33 @@ Public Class CBattleSystem
             sendMessage("A " & Monster3.Information.Name & " attacks!", False)
         End If
 
-        Dim AttkOrder As Integer
+        Dim OrderRoll As Integer
         ' The roll picks an order: below 50 the player goes first, and below 70 the monsters go
         ' first. Below 80 monst2 leads, but only if it exists. Below 90 monst3 leads, but only if
         ' it exists. Anything else falls back to player first.
-        AttkOrder = Startup.Rand(0, 100)
+        OrderRoll = Startup.Rand(0, 100)
         AttackOrder = New ArrayList
-        If AttkOrder < 50 Then
+        If OrderRoll < 50 Then
             AttackOrder.Add("player")
             AttackOrder.Add("monst1")
             If monst2 = True Then AttackOrder.Add("monst2")
             If monst3 = True Then AttackOrder.Add("monst3")
             'player, monster1, monster2, monster3
-        ElseIf AttkOrder < 70 Then
+        ElseIf OrderRoll < 70 Then
             AttackOrder.Add("monst1")
             If monst2 = True Then AttackOrder.Add("monst2")
             If monst3 = True Then AttackOrder.Add("monst3")
             AttackOrder.Add("player")
 
             'monster1, monster2, monster3, player
-        ElseIf AttkOrder < 80 And monst2 = True Then
+        ElseIf OrderRoll < 80 And monst2 = True Then
             If monst2 = True Then AttackOrder.Add("monst2")
             If monst3 = True Then AttackOrder.Add("monst3")
             AttackOrder.Add("player")
             AttackOrder.Add("monst1")
 
             'monst2, monst3, player, monster1
-        ElseIf AttkOrder < 90 And monst3 = True Then
+        ElseIf OrderRoll < 90 And monst3 = True Then
             If monst3 = True Then AttackOrder.Add("monst3")
             AttackOrder.Add("player")
             AttackOrder.Add("monst1")

@@ -72,13 +72,13 @@ Public Class CMonster
         m_FileManager.FoundFiles.Add("Defense=" & Stats.Defense)
         m_FileManager.FoundFiles.Add("Power=" & Stats.Power)
         m_FileManager.FoundFiles.Add("Fleeable=" & Fleeable)
-        Dim Skill_Til As String
+        Dim SkillName As String
         ' Each Skill= line is followed by its Category= line. IndexOf returns the first match, so
         ' a duplicated skill name is written with the category of its first copy. Category must
         ' hold at least as many entries as Skill.
-        For Each Skill_Til In Skills.Skill
-            m_FileManager.FoundFiles.Add("Skill=" & Skill_Til)
-            m_FileManager.FoundFiles.Add("Category=" & Skills.Category(Skills.Skill.IndexOf(Skill_Til)))
+        For Each SkillName In Skills.Skill
+            m_FileManager.FoundFiles.Add("Skill=" & SkillName)
+            m_FileManager.FoundFiles.Add("Category=" & Skills.Category(Skills.Skill.IndexOf(SkillName)))
         Next
         m_FileManager.SaveFile(Information.Name, "Projects\" & ProjectName & "\Monsters\" & Information.Race & "\")
         ' The description goes to its own file, <Name>_Description, in the same Race folder.
@@ -211,14 +211,13 @@ Public Class CMonster
         Dim R As New Random
         ' The index runs from 0 to Count - 1 and also picks the category, so Category needs at
         ' least as many entries as Skill.
-        Dim Rand As Integer = R.Next(0, Skills.Skill.Count)
-        Dim loadfromprojects As Boolean = Project.bTesting
-        Skill.Load(Skills.Skill.Item(Rand), Skills.Category.Item(Rand), loadfromprojects)
+        Dim SkillIndex As Integer = R.Next(0, Skills.Skill.Count)
+        Skill.Load(Skills.Skill.Item(SkillIndex), Skills.Category.Item(SkillIndex), Project.bTesting)
         Dim damage As Integer = Stats.Power + Stats.Strength
         ' "/" gives a Double, and assigning it back to Integer rounds to even: 15 / 2 = 7.5
         ' becomes 8, and 13 / 2 = 6.5 becomes 6.
         damage = damage / 2
-        damage = damage + (Skill.Rates.Damage * "0.5")
+        damage = damage + (Skill.Rates.Damage * 0.5)
         BattleSystem.sendMessage(Information.Name & " uses " & Skill.Information.Name & " and damages you for " & damage & " hp!", False)
         Player.PlayerInformation.Stats.Health -= damage
         If Player.PlayerInformation.Stats.Health <= 0 Then

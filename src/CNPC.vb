@@ -35,14 +35,14 @@ Public Class CNPC
         If Information.Name = "" Then
             Exit Sub
         End If
-        Dim m_FileManger As New TBG.Utility.CFileManager
-        m_FileManger.FoundFiles.Add("Name=" & Information.Name)
-        m_FileManger.FoundFiles.Add("Category=" & Information.Category)
-        m_FileManger.FoundFiles.Add("Description=" & Information.Description)
-        m_FileManger.FoundFiles.Add("InitialDialog=" & Information.Dialog.Name)
-        m_FileManger.FoundFiles.Add("InitialCategory=" & Information.Dialog.Category)
-        m_FileManger.FoundFiles.Add("bInitialDialog=" & Information.Dialog.InitialDialog)
-        m_FileManger.SaveFile(Information.Name, "Projects\" & ProjectName & "\NPC\" & Information.Category & "\")
+        Dim m_FileManager As New TBG.Utility.CFileManager
+        m_FileManager.FoundFiles.Add("Name=" & Information.Name)
+        m_FileManager.FoundFiles.Add("Category=" & Information.Category)
+        m_FileManager.FoundFiles.Add("Description=" & Information.Description)
+        m_FileManager.FoundFiles.Add("InitialDialog=" & Information.Dialog.Name)
+        m_FileManager.FoundFiles.Add("InitialCategory=" & Information.Dialog.Category)
+        m_FileManager.FoundFiles.Add("bInitialDialog=" & Information.Dialog.InitialDialog)
+        m_FileManager.SaveFile(Information.Name, "Projects\" & ProjectName & "\NPC\" & Information.Category & "\")
     End Sub
     ''' <summary>
     ''' Reads the NPC file first, then the dialog file that it names. Information is replaced with a

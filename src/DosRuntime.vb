@@ -18,17 +18,16 @@ Module DosRuntime
         ' this start ends.
         If (Directory.Exists(Runtime.ProjectDirectory & "Players")) Then
             Dim txtCommandLine As String
-            Dim runtimeGame As New TBG.Utility.CFileSearcher("*.*")
+            Dim playerSearcher As New TBG.Utility.CFileSearcher("*.*")
             Dim bFileExists As Boolean = False
             Dim playername As String
-            Dim loadplayer As String
             Dim ContinueString As String
             Dim fi As FileInfo
-            runtimeGame.Search(Runtime.ProjectDirectory & "Players", False)
+            playerSearcher.Search(Runtime.ProjectDirectory & "Players", False)
             Do While (bFileExists = False)
                 Console.WriteLine("Enter your name: ")
                 playername = ReadLine()
-                For Each fi In runtimeGame.Matches
+                For Each fi In playerSearcher.Matches
                     ' A player's save is the typed name plus ".information"; the prompt repeats
                     ' until such a file is found.
                     If (fi.Name = playername & ".information") Then

@@ -55,7 +55,7 @@ Module Startup
             If (Runtime.bDosMode = True) Then
                 DosRuntime.StartProject()
             Else
-                Dim frmRuntime As New frmStartup
+                Dim frmStartup As New frmStartup
                 ' Set before the first Log call so this run writes to a log named after the
                 ' executable.
                 LogFilename = App & ".log"
@@ -63,7 +63,7 @@ Module Startup
                 Log("Startup time: " & DateTime.Now)
                 Log("Loading " & App & "...")
                 bEngineRunning = True
-                frmRuntime.Show()
+                frmStartup.Show()
                 Do While (bEngineRunning = True)
                     System.Windows.Forms.Application.DoEvents()
                 Loop

@@ -8,9 +8,9 @@ Public Class frmCustomPlayer
 
     Private Sub frmCustomPlayer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim currfilem As New CFileManager
-        currfilem.FindFolders("Projects\" & ProjectName & "\Worlds\")
-        For Each folder As String In currfilem.FoundFolders
+        Dim filemanager As New CFileManager
+        filemanager.FindFolders("Projects\" & ProjectName & "\Worlds\")
+        For Each folder As String In filemanager.FoundFolders
             comWorlds.Items.Add(folder)
         Next
         If comWorlds.Items.Count >= 1 Then comWorlds.SelectedIndex = 0
@@ -20,7 +20,7 @@ Public Class frmCustomPlayer
         ' can only be chosen after the world.
         comRooms.SelectedItem = Project.StartingRoom
         If IO.File.Exists(InstallDirectory & "Projects\" & ProjectName & "\custom.player") = True Then
-            Dim linee As String
+            Dim line As String
             Dim SavedRoom As String
 
             ' File number 1 is also used by btnLoad_Click, so it must be closed before that
@@ -28,40 +28,40 @@ Public Class frmCustomPlayer
             FileOpen(1, InstallDirectory & "Projects\" & ProjectName & "\custom.player", OpenMode.Input, OpenAccess.Read)
 
             Do Until EOF(1)
-                linee = (LineInput(1))
+                line = (LineInput(1))
                 ' Each Substring skips its key, for example "Gold=50".Substring(5) gives "50".
-                If linee.StartsWith("Name=") = True Then
-                    txtName.Text = linee.Substring(5)
+                If line.StartsWith("Name=") = True Then
+                    txtName.Text = line.Substring(5)
                 End If
-                If linee.StartsWith("Room=") = True Then
-                    SavedRoom = linee.Substring(5)
+                If line.StartsWith("Room=") = True Then
+                    SavedRoom = line.Substring(5)
                 End If
-                If linee.StartsWith("World=") = True Then
-                    comWorlds.SelectedItem = linee.Substring(6)
+                If line.StartsWith("World=") = True Then
+                    comWorlds.SelectedItem = line.Substring(6)
                 End If
-                If linee.StartsWith("Agility=") = True Then
-                    txtAgility.Text = linee.Substring(8)
+                If line.StartsWith("Agility=") = True Then
+                    txtAgility.Text = line.Substring(8)
                 End If
-                If linee.StartsWith("Defense=") = True Then
-                    txtDefense.Text = linee.Substring(8)
+                If line.StartsWith("Defense=") = True Then
+                    txtDefense.Text = line.Substring(8)
                 End If
-                If linee.StartsWith("Gold=") = True Then
-                    txtGold.Text = linee.Substring(5)
+                If line.StartsWith("Gold=") = True Then
+                    txtGold.Text = line.Substring(5)
                 End If
-                If linee.StartsWith("Health=") = True Then
-                    txtHealth.Text = linee.Substring(7)
+                If line.StartsWith("Health=") = True Then
+                    txtHealth.Text = line.Substring(7)
                 End If
-                If linee.StartsWith("MaxHealth=") = True Then
-                    txtMaxHealth.Text = linee.Substring(10)
+                If line.StartsWith("MaxHealth=") = True Then
+                    txtMaxHealth.Text = line.Substring(10)
                 End If
-                If linee.StartsWith("MaxMana=") = True Then
-                    txtMaxMana.Text = linee.Substring(8)
+                If line.StartsWith("MaxMana=") = True Then
+                    txtMaxMana.Text = line.Substring(8)
                 End If
-                If linee.StartsWith("Mana=") = True Then
-                    txtMana.Text = linee.Substring(5)
+                If line.StartsWith("Mana=") = True Then
+                    txtMana.Text = line.Substring(5)
                 End If
-                If linee.StartsWith("Power=") = True Then
-                    txtPower.Text = linee.Substring(6)
+                If line.StartsWith("Power=") = True Then
+                    txtPower.Text = line.Substring(6)
                 End If
             Loop
             FileClose(1)
@@ -75,10 +75,10 @@ Public Class frmCustomPlayer
     ''' when the folder is empty.
     ''' </summary>
     Private Sub comWorlds_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comWorlds.SelectedIndexChanged
-        Dim currfilem As New CFileManager
-        currfilem.FindFiles("Projects\" & ProjectName & "\Worlds\" & comWorlds.Text & "\", "*.*")
+        Dim filemanager As New CFileManager
+        filemanager.FindFiles("Projects\" & ProjectName & "\Worlds\" & comWorlds.Text & "\", "*.*")
         comRooms.Items.Clear()
-        For Each room As String In currfilem.FoundFiles
+        For Each room As String In filemanager.FoundFiles
             comRooms.Items.Add(room)
         Next
         If comRooms.Items.Count >= 1 Then comRooms.SelectedIndex = 0

@@ -556,13 +556,13 @@ Public Class CPlayer
     ''' built from that total.
     ''' </summary>
     Public Sub UpdateExperiance(ByVal AddExp As Integer)
-        Dim nReminder As Long
+        Dim nRemainder As Long
         If PlayerInformation.Stats.Experiance + AddExp >= PlayerInformation.Stats.RequiredExperiance Then
-            nReminder = PlayerInformation.Stats.Experiance + AddExp
-            nReminder -= PlayerInformation.Stats.RequiredExperiance
+            nRemainder = PlayerInformation.Stats.Experiance + AddExp
+            nRemainder -= PlayerInformation.Stats.RequiredExperiance
             PlayerInformation.Stats.Experiance = PlayerInformation.Stats.RequiredExperiance
             PlayerInformation.Stats.Level += 1
-            PlayerInformation.Stats.Experiance += nReminder
+            PlayerInformation.Stats.Experiance += nRemainder
             ' This uses the level after the increment. From Experiance 80, RequiredExperiance 100,
             ' Level 1 and AddExp 50: the remainder is 30, Experiance becomes 130, Level becomes 2,
             ' and RequiredExperiance becomes 260.

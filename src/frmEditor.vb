@@ -59,7 +59,7 @@ Public Class frmEditor
         'Create a new project
         Dim strProjectName As String = "New Project"
         Dim strAuthorName As String
-        Dim X As CFileManager
+        Dim myFileManager As CFileManager
 
         Startup.Log("New project requested.", False)
         strProjectName = InputBox("Enter the name of your project", "New Project", strProjectName)
@@ -116,15 +116,15 @@ Public Class frmEditor
         Me.txtInvalidDirection.Text = Startup.Project.Messages.InvalidDirection
         Me.txtAboutProject.Clear()
 
-        X = New CFileManager
+        myFileManager = New CFileManager
         Startup.Log("Saving project.", False)
         ' FoundFiles holds the lines for SaveFile here. Each key must match a prefix read back in
         ' mnuProjectLoad_Click.
-        X.FoundFiles.Add("ProjectName=" & Startup.ProjectName)
-        X.FoundFiles.Add("AuthorName=" & Startup.AuthorName)
-        X.FoundFiles.Add("ProjectVersion=" & Startup.ProjectVersion)
-        X.FoundFiles.Add("InvalidDirection=" & Startup.Project.Messages.InvalidDirection)
-        X.SaveFile(Startup.ProjectName & ".information", "Projects\" & Startup.ProjectName)
+        myFileManager.FoundFiles.Add("ProjectName=" & Startup.ProjectName)
+        myFileManager.FoundFiles.Add("AuthorName=" & Startup.AuthorName)
+        myFileManager.FoundFiles.Add("ProjectVersion=" & Startup.ProjectVersion)
+        myFileManager.FoundFiles.Add("InvalidDirection=" & Startup.Project.Messages.InvalidDirection)
+        myFileManager.SaveFile(Startup.ProjectName & ".information", "Projects\" & Startup.ProjectName)
 
         Me.txtAuthor.Text = Startup.AuthorName
         Me.grpAbout.Text = "About " & Startup.ProjectName & " and credits"
@@ -144,7 +144,7 @@ Public Class frmEditor
     ''' </summary>
     Private Sub mnuProjectDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuProjectDelete.Click
         'Is this a loaded project?
-        Dim X As MsgBoxResult
+        Dim Answer As MsgBoxResult
 
         ' With nothing selected, SelectedItem is Nothing, which Visual Basic compares equal to an
         ' empty string, so the check below also covers no selection.
@@ -161,10 +161,10 @@ Public Class frmEditor
         If Me.lstProjects.SelectedItem = Startup.ProjectName Then
             ' The DialogResult is compared against MsgBoxResult.No; both enumerations give No the
             ' value 7.
-            X = Windows.Forms.MessageBox.Show("You are about to delete a currently loaded project. Is this okay?", "Delete Project", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            Answer = Windows.Forms.MessageBox.Show("You are about to delete a currently loaded project. Is this okay?", "Delete Project", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
             'Was the no option chosen?
-            If X = MsgBoxResult.No Then Exit Sub
+            If Answer = MsgBoxResult.No Then Exit Sub
 
 
         End If
@@ -472,7 +472,7 @@ Public Class frmEditor
     Private Sub mnuPublish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPublish.Click
         'Publish the current project
         Dim strPublishPath As String
-        Dim myFileManager As CFileSearcher
+        Dim projectSearcher As CFileSearcher
         Dim X As System.IO.FileInfo
         Dim i As System.IO.DirectoryInfo
         Dim u As System.IO.DirectoryInfo
@@ -515,15 +515,15 @@ Public Class frmEditor
 
         'We have created our runtime's location. Now copy all needed files into it. 
         'To do this, we use the CFileSearcher class with the search
-        myFileManager = New CFileSearcher("*.*")
+        projectSearcher = New CFileSearcher("*.*")
 
         'Now, start a search 
         Startup.Log("Searching for required project files.", False)
-        myFileManager.Search(Startup.InstallDirectory & "Projects\" & Startup.ProjectName, False)
+        projectSearcher.Search(Startup.InstallDirectory & "Projects\" & Startup.ProjectName, False)
 
         'Now, copy everything found into the strPublishPath
         Startup.Log("Copying found files.", False)
-        For Each X In myFileManager.Matches
+        For Each X In projectSearcher.Matches
             ' File.Copy without the overwrite flag raises IOException when the target file already
             ' exists, which stops the publish partway through.
             System.IO.File.Copy(X.FullName, strPublishPath & "\" & X.Name)
@@ -532,17 +532,17 @@ Public Class frmEditor
         ' Matches is reused by every search. The loops read its entries as FileInfo after Search
         ' and as DirectoryInfo after Find_Directory, so it is cleared before each search or the
         ' next loop would meet entries of the wrong type.
-        myFileManager.Matches.Clear()
+        projectSearcher.Matches.Clear()
 
         'Now, create all the needed files from the projects folder
         Startup.Log("Creating project directories and copying project files.", False)
 
-        myFileManager.Find_Directory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Items", True)
-        If myFileManager.Matches.Count > 0 Then
+        projectSearcher.Find_Directory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Items", True)
+        If projectSearcher.Matches.Count > 0 Then
             'Create the items Directory
             System.IO.Directory.CreateDirectory(strPublishPath & "\Items")
             Startup.Log("Directory created: \Published\items", False)
-            For Each i In myFileManager.Matches
+            For Each i In projectSearcher.Matches
                 'create this directory
                 Startup.Log("Directory Created: \Published\Items\" & i.Name, False)
                 System.IO.Directory.CreateDirectory(strPublishPath & "\Items\" & i.Name)
@@ -558,14 +558,14 @@ Public Class frmEditor
         End If
 
         'Next, create the Worlds directory and the subfolders
-        myFileManager.Matches.Clear()
-        myFileManager.Find_Directory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Worlds", True)
-        If myFileManager.Matches.Count > 0 Then
+        projectSearcher.Matches.Clear()
+        projectSearcher.Find_Directory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Worlds", True)
+        If projectSearcher.Matches.Count > 0 Then
             'Create the worlds folder
             System.IO.Directory.CreateDirectory(strPublishPath & "\Worlds")
             Startup.Log("Directory created: \Published\Worlds", False)
             'Create each world's folder and copy it's information into it's folder.
-            For Each u In myFileManager.Matches
+            For Each u In projectSearcher.Matches
                 System.IO.Directory.CreateDirectory(strPublishPath & "\Worlds\" & u.Name)
                 Startup.Log("Directory created: \Published\Worlds\" & u.Name, False)
                 worldSearcher = New CFileSearcher("*.*")
@@ -579,14 +579,14 @@ Public Class frmEditor
         End If
 
         'Next, create the NPC directory and the subfolders.
-        myFileManager.Matches.Clear()
-        myFileManager.Find_Directory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\NPC", True)
-        If myFileManager.Matches.Count > 0 Then
+        projectSearcher.Matches.Clear()
+        projectSearcher.Find_Directory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\NPC", True)
+        If projectSearcher.Matches.Count > 0 Then
             'Create the NPC folder
             Startup.Log("Directory created: \Published\NPC", False)
             System.IO.Directory.CreateDirectory(strPublishPath & "\NPC")
             'Create each NPC and copy it's information into it's folder
-            For Each i In myFileManager.Matches
+            For Each i In projectSearcher.Matches
                 Startup.Log("Directory Created: \Published\NPC\" & i.Name, False)
                 System.IO.Directory.CreateDirectory(strPublishPath & "\NPC\" & i.Name)
                 npcSearcher = New CFileSearcher("*.*")
@@ -600,14 +600,14 @@ Public Class frmEditor
         End If
 
         'Create the dialog directory and the sub-folders
-        myFileManager.Matches.Clear()
-        myFileManager.Find_Directory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Dialogs", True)
-        If myFileManager.Matches.Count > 0 Then
+        projectSearcher.Matches.Clear()
+        projectSearcher.Find_Directory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Dialogs", True)
+        If projectSearcher.Matches.Count > 0 Then
             'Create the dialogs folder
             Startup.Log("Directory Created: \Published\Dialogs", False)
             System.IO.Directory.CreateDirectory(strPublishPath & "\Dialogs")
             'Create all the subfolders and copy information into them.
-            For Each d In myFileManager.Matches
+            For Each d In projectSearcher.Matches
                 Startup.Log("Directory Created: \Published\Dialogs\" & d.Name, False)
                 System.IO.Directory.CreateDirectory(strPublishPath & "\Dialogs\" & d.Name)
                 dialogSearcher = New CFileSearcher("*.*")
@@ -621,14 +621,14 @@ Public Class frmEditor
         End If
 
         'Create the monsters directory and the sub-folders
-        myFileManager.Matches.Clear()
-        myFileManager.Find_Directory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Monsters", True)
-        If myFileManager.Matches.Count > 0 Then
+        projectSearcher.Matches.Clear()
+        projectSearcher.Find_Directory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Monsters", True)
+        If projectSearcher.Matches.Count > 0 Then
             'Create the monster folder
             Startup.Log("Directory created: \Published\Monsters", False)
             System.IO.Directory.CreateDirectory(strPublishPath & "\Monsters")
             'Create all the subfolders and copy the information into them
-            For Each u In myFileManager.Matches
+            For Each u In projectSearcher.Matches
                 Startup.Log("Directory created: \Published\Monsters\" & u.Name, False)
                 System.IO.Directory.CreateDirectory(strPublishPath & "\Monsters\" & u.Name)
                 myMonsterSearcher = New CFileSearcher("*.*")
@@ -642,14 +642,14 @@ Public Class frmEditor
         End If
 
         'Create the skills folder and the sub folders
-        myFileManager.Matches.Clear()
-        myFileManager.Find_Directory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Skills", True)
-        If myFileManager.Matches.Count > 0 Then
+        projectSearcher.Matches.Clear()
+        projectSearcher.Find_Directory(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Skills", True)
+        If projectSearcher.Matches.Count > 0 Then
             'Created the skills folder
             Startup.Log("Directory created: \Published\Skills", False)
             System.IO.Directory.CreateDirectory(strPublishPath & "\Skills")
             'Create all the subfolders and copy the information into them
-            For Each d In myFileManager.Matches
+            For Each d In projectSearcher.Matches
                 Startup.Log("Directory created: \Published\Skills\" & d.Name, False)
                 System.IO.Directory.CreateDirectory(strPublishPath & "\Skills\" & d.Name)
                 skillSearcher = New CFileSearcher("*.*")

@@ -53,7 +53,7 @@ Public Class frmRoomEditor_ForestGenerator
         ' Both combos are drop-down lists of 8 to 50, so the parse succeeds once an index is set.
         ' For example, 8 x 10 gives 80 rooms and 50 x 50 gives 2500.
         finalsize = CInt(comSizeX.Text)
-        finalsize *= CDbl(comSizeY.Text)
+        finalsize *= CInt(comSizeY.Text)
 
         lblRooms.Text = "Rooms in forest: " & CStr(finalsize) & " rooms."
 
@@ -91,7 +91,7 @@ Public Class frmRoomEditor_ForestGenerator
         'Calculate the size of this forest
         Dim finalsize As Integer
         finalsize = CInt(comSizeX.Text)
-        finalsize *= CDbl(comSizeY.Text)
+        finalsize *= CInt(comSizeY.Text)
 
         ' Value rises by one per room from 0, also in a second generation, so it reaches Maximum
         ' when the last file is saved.
@@ -121,7 +121,6 @@ Public Class frmRoomEditor_ForestGenerator
 
 
                 Dim FM As New CFileManager
-                Dim rnd As New Random
 
                 'Build the roomdata saving file
 
@@ -133,10 +132,6 @@ Public Class frmRoomEditor_ForestGenerator
                 FM.FoundFiles.Add("RoomDescription=" & Room.Information.Description)
 
                 'now the file have been gathid up save the room>
-
-                'first create a random door size
-                Dim rndnumber As Integer
-                rndnumber = rnd.Next(1, 4)  '3 randoms
 
                 'save all doors!
                 If Room.Information.Doors.North.LinkedRoom <> "" Then
@@ -193,9 +188,9 @@ Public Class frmRoomEditor_ForestGenerator
 
         End If
 
-        Dim value As New Random
+        Dim rnd As New Random
         ' With the single standard entry, Next(0, 0) returns 0.
-        Return AL(value.Next(0, AL.Count - 1))
+        Return AL(rnd.Next(0, AL.Count - 1))
     End Function
 
     ''' <summary>
@@ -270,7 +265,7 @@ Public Class frmRoomEditor_ForestGenerator
 
         Dim finalsize As Integer
         finalsize = CInt(comSizeX.Text)
-        finalsize *= CDbl(comSizeY.Text)
+        finalsize *= CInt(comSizeY.Text)
 
         lblRooms.Text = "Rooms in forest: " & CStr(finalsize) & " rooms."
 

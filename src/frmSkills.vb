@@ -117,7 +117,7 @@ Public Class frmSkills
         Me.txtSkillName.Text = Nothing
         Me.txtMPCost.Text = 0
         Me.txtExplanation.Text = " uses this skill!"
-        Dim StartLoop As Integer = 0, FinishLoop As Integer, Counter As Integer
+        Dim StartLoop As Integer = 0, FinishLoop As Integer
         ' SetItemChecked does not raise SelectedIndexChanged, so the new skill's Conditions and
         ' Attributes are not rebuilt here.
         For FinishLoop = StartLoop To Me.lstConditions.Items.Count - 1
@@ -237,8 +237,7 @@ Public Class frmSkills
         Me.chkStrength.Checked = Startup.Skill.Status_Down.Strength
         Me.chkPower.Checked = Startup.Skill.Status_Down.Power
 
-        Dim StartLoop As Integer = 0, FinishLoop As Integer, FinishLoop2 As Integer, StartLoop2 As Integer
-        Dim Exists As Boolean
+        Dim StartLoop As Integer = 0, FinishLoop As Integer, StartLoop2 As Integer
 
         ' Every box is cleared first, then the loaded skill's are checked; conditions that match no
         ' list item are skipped.
@@ -249,24 +248,19 @@ Public Class frmSkills
             Me.lstAttributes.SetItemChecked(StartLoop2, False)
         Next
         For FinishLoop = StartLoop To Startup.Skill.Conditions.Count - 1
-            Exists = False
             For StartLoop2 = 0 To Me.lstConditions.Items.Count - 1
                 If Me.lstConditions.Items(StartLoop2) = Startup.Skill.Conditions.Item(FinishLoop) Then
                     Me.lstConditions.SetItemChecked(StartLoop2, True)
-                    Exists = True
                 End If
             Next
         Next
 
-        Dim StartLoop3 As Integer = 0, FinishLoop3 As Integer, FinishLoop4 As Integer, StartLoop4 As Integer
-        Dim Exists2 As Boolean
+        Dim StartLoop3 As Integer = 0, FinishLoop3 As Integer, StartLoop4 As Integer
 
         For FinishLoop3 = StartLoop3 To Startup.Skill.Attributes.Count - 1
-            Exists2 = False
             For StartLoop4 = 0 To Me.lstAttributes.Items.Count - 1
                 If Me.lstAttributes.Items(StartLoop4) = Startup.Skill.Attributes.Item(FinishLoop3) Then
                     Me.lstAttributes.SetItemChecked(StartLoop4, True)
-                    Exists2 = True
                 End If
             Next
         Next

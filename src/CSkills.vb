@@ -129,7 +129,7 @@ Public Class CSkills
 
         ' The description goes in a separate <Name>_Description file, and only when it is
         ' non-empty.
-        If Information.Description = Nothing = True Or Information.Description = "" = True Then
+        If Information.Description = Nothing Or Information.Description = "" Then
         Else
             FileMan = New TBG.Utility.CFileManager
             FileMan.FoundFiles.Add(Information.Description)
@@ -141,14 +141,14 @@ Public Class CSkills
     ''' </summary>
     Public Sub Load(ByVal Name As String, ByVal Category As String, Optional ByVal bNeedsProjectsFolder As Boolean = False)
         Dim Fileman As New TBG.Utility.CFileManager
-        Dim CustomFol As String
+        Dim Folder As String
 
         If bNeedsProjectsFolder = True Then
-            CustomFol = Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Skills\" & Category & "\"
+            Folder = Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Skills\" & Category & "\"
         Else
-            CustomFol = Startup.Runtime.ProjectDirectory & "Skills\" & Category & "\"
+            Folder = Startup.Runtime.ProjectDirectory & "Skills\" & Category & "\"
         End If
-        Fileman.LoadFile(Name, CustomFol)
+        Fileman.LoadFile(Name, Folder)
         Conditions.Clear()
         Attributes.Clear()
         Information.Description = ""
@@ -207,8 +207,8 @@ Public Class CSkills
         Next
         ' Category is never read from the file. It always comes from the argument.
         Information.Category = Category
-        If IO.File.Exists(CustomFol & Name & "_Description") = True Then
-            Fileman.LoadFile(Name & "_Description", CustomFol)
+        If IO.File.Exists(Folder & Name & "_Description") = True Then
+            Fileman.LoadFile(Name & "_Description", Folder)
             For Each Line As String In Fileman.FoundFiles
                 ' Each line gets a line break appended.
                 Information.Description = Information.Description & Line & vbCrLf

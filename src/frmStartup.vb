@@ -44,7 +44,7 @@ Public Class frmStartup
         Player.Create(strPlayerName)
         ' Changing the index raises comGender_SelectedIndexChanged, which also saves the new
         ' player.
-        comGender.SelectedIndex = 0
+        comGender.SelectedIndex = CPlayer.E_GENDER.Male
         Me.lstPlayers.Items.Add(strPlayerName)
         Log(strPlayerName & " saved.", False)
     End Sub
@@ -95,7 +95,7 @@ Public Class frmStartup
         lblGold.Text = "Gold: " & Player.PlayerInformation.Stats.Gold
         ' Unknown shows as Male; the index change then saves Male over Unknown.
         If Player.PlayerInformation.Gender = CPlayer.E_GENDER.Unknown Then
-            comGender.SelectedIndex = 0
+            comGender.SelectedIndex = CPlayer.E_GENDER.Male
         Else
             comGender.SelectedIndex = Player.PlayerInformation.Gender
         End If

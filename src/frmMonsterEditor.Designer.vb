@@ -69,7 +69,7 @@ Partial Class frmMonsterEditor
     Friend WithEvents lblPlayerCanFlee As System.Windows.Forms.Label
     Friend WithEvents lblGender As System.Windows.Forms.Label
     Friend WithEvents txtpDeathMessage As System.Windows.Forms.RichTextBox
-    Friend WithEvents txtpAttackMEssage As System.Windows.Forms.RichTextBox
+    Friend WithEvents txtpAttackMessage As System.Windows.Forms.RichTextBox
     Friend WithEvents lblpDefense As System.Windows.Forms.Label
     Friend WithEvents lblpAgility As System.Windows.Forms.Label
     Friend WithEvents lblpPower As System.Windows.Forms.Label
@@ -100,7 +100,7 @@ Partial Class frmMonsterEditor
         Me.lblGender = New System.Windows.Forms.Label
         Me.txtpDeathMessage = New System.Windows.Forms.RichTextBox
         Me.Label13 = New System.Windows.Forms.Label
-        Me.txtpAttackMEssage = New System.Windows.Forms.RichTextBox
+        Me.txtpAttackMessage = New System.Windows.Forms.RichTextBox
         Me.Label14 = New System.Windows.Forms.Label
         Me.lblpDefense = New System.Windows.Forms.Label
         Me.lblpAgility = New System.Windows.Forms.Label
@@ -244,7 +244,7 @@ Partial Class frmMonsterEditor
         Me.GroupBox5.Controls.Add(Me.lblGender)
         Me.GroupBox5.Controls.Add(Me.txtpDeathMessage)
         Me.GroupBox5.Controls.Add(Me.Label13)
-        Me.GroupBox5.Controls.Add(Me.txtpAttackMEssage)
+        Me.GroupBox5.Controls.Add(Me.txtpAttackMessage)
         Me.GroupBox5.Controls.Add(Me.Label14)
         Me.GroupBox5.Controls.Add(Me.lblpDefense)
         Me.GroupBox5.Controls.Add(Me.lblpAgility)
@@ -298,16 +298,16 @@ Partial Class frmMonsterEditor
         Me.Label13.TabIndex = 21
         Me.Label13.Text = "Death Message"
         '
-        'txtpAttackMEssage
+        'txtpAttackMessage
         '
-        Me.txtpAttackMEssage.Location = New System.Drawing.Point(24, 256)
-        Me.txtpAttackMEssage.Multiline = False
-        Me.txtpAttackMEssage.Name = "txtpAttackMEssage"
-        Me.txtpAttackMEssage.ReadOnly = True
-        Me.txtpAttackMEssage.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
-        Me.txtpAttackMEssage.Size = New System.Drawing.Size(152, 24)
-        Me.txtpAttackMEssage.TabIndex = 20
-        Me.txtpAttackMEssage.Text = " attacks you!"
+        Me.txtpAttackMessage.Location = New System.Drawing.Point(24, 256)
+        Me.txtpAttackMessage.Multiline = False
+        Me.txtpAttackMessage.Name = "txtpAttackMessage"
+        Me.txtpAttackMessage.ReadOnly = True
+        Me.txtpAttackMessage.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
+        Me.txtpAttackMessage.Size = New System.Drawing.Size(152, 24)
+        Me.txtpAttackMessage.TabIndex = 20
+        Me.txtpAttackMessage.Text = " attacks you!"
         '
         'Label14
         '

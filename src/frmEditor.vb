@@ -144,7 +144,7 @@ Public Class frmEditor
     ''' </summary>
     Private Sub mnuProjectDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuProjectDelete.Click
         'Is this a loaded project?
-        Dim Answer As MsgBoxResult
+        Dim Answer As DialogResult
 
         ' With nothing selected, SelectedItem is Nothing, which Visual Basic compares equal to an
         ' empty string, so the check below also covers no selection.
@@ -159,12 +159,10 @@ Public Class frmEditor
 
         'IF this is the currently loaded project.
         If Me.lstProjects.SelectedItem = Startup.ProjectName Then
-            ' The DialogResult is compared against MsgBoxResult.No; both enumerations give No the
-            ' value 7.
             Answer = Windows.Forms.MessageBox.Show("You are about to delete a currently loaded project. Is this okay?", "Delete Project", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
             'Was the no option chosen?
-            If Answer = MsgBoxResult.No Then Exit Sub
+            If Answer = DialogResult.No Then Exit Sub
 
 
         End If

@@ -281,7 +281,7 @@ Public Class frmMonsterEditor
         lblpDefense.Text = "Defense: " & Preview.Stats.Defense
         lblpStrength.Text = "Strength: " & Preview.Stats.Strength
         lblpPower.Text = "Power: " & Preview.Stats.Power
-        txtpAttackMEssage.Text = Preview.Information.Attack_Message
+        txtpAttackMessage.Text = Preview.Information.Attack_Message
         txtpDeathMessage.Text = Preview.Information.Death_Message
         txtpDescription.Text = Preview.Information.Description
         lblExp.Text = "Experiance: " & Preview.Stats.Experiance
@@ -360,8 +360,7 @@ Public Class frmMonsterEditor
             MessageBox.Show("Select a race to remove first!", "Failed to remove", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
-        ' MessageBox returns a DialogResult; its No has the same value as MsgBoxResult.No.
-        If MessageBox.Show("You are about to remove the race " & Race & " and every monster in it. Is this okay?", "Remove Race", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = MsgBoxResult.No Then Exit Sub
+        If MessageBox.Show("You are about to remove the race " & Race & " and every monster in it. Is this okay?", "Remove Race", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
         IO.Directory.Delete(InstallDirectory & "Projects\" & ProjectName & "\Monsters\" & Race, True)
         comRaces.Items.Remove(Race)
         comExistingRaces.Items.Remove(Race)

@@ -72,9 +72,9 @@ Public Class frmSkills
             Exit Sub
         End If
 
-        Dim Answer As MsgBoxResult
+        Dim Answer As DialogResult
         Answer = MessageBox.Show("You are about to delete the category " & Category & " and every skill in it. Is this okay?", "Delete Category", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        If Answer = MsgBoxResult.No Then Exit Sub
+        If Answer = DialogResult.No Then Exit Sub
 
         System.IO.Directory.Delete(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Skills\" & Category, True)
         Me.comCategories.Items.Remove(Category)
@@ -274,11 +274,10 @@ Public Class frmSkills
             Exit Sub
         End If
 
-        Dim Answer As MsgBoxResult
+        Dim Answer As DialogResult
         Answer = MessageBox.Show("You are about to delete an existing skill. Is this okay?", "Delete Skill", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
-        ' MessageBox returns a DialogResult; its No has the same value as MsgBoxResult.No.
-        If Answer = MsgBoxResult.No Then Exit Sub
+        If Answer = DialogResult.No Then Exit Sub
 
         ' File.Delete does nothing when the file is already gone.
         System.IO.File.Delete(Startup.InstallDirectory & "Projects\" & Startup.ProjectName & "\Skills\" & Me.comCategories.Text & "\" & Me.lstSkills.SelectedItem)

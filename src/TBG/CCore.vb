@@ -6,15 +6,13 @@ Namespace TBG
 Public Class CCore
 
     Public Sub shutdown()
-        Dim Message As MsgBoxResult
+        Dim Message As DialogResult
         Dim Project As CProject = startup.Project
         If startup.ProjectName = "" Then
             End
         End If
-        ' The DialogResult is stored as MsgBoxResult. Yes has the same value in both enums, so the
-        ' comparison holds.
         Message = MessageBox.Show("Save any changes made to your project?", "Save changes?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        If Message = MsgBoxResult.Yes Then
+        If Message = DialogResult.Yes Then
             Project.save()
             End
         Else

@@ -42,7 +42,7 @@ Public Class frmSkills
             Me.comCategories.SelectedIndex = 0
         End If
 
-        ' The DropDownList starts with no selection; setting index 0 makes "Missed." the default
+        ' The DropDownList starts with no selection; selecting Missed makes "Missed." the default
         ' stored evade message.
         Me.comEvadeMessage.SelectedIndex = CSkills.E_EVADE_MESSAGE.Missed
     End Sub
